@@ -46,10 +46,10 @@ Partial Public NotInheritable Class OrderHeader
     Private Sub CommissionPercent_Changed()
         If CommissionPercent <> 0 Then
             CommissionAmount = CommissionPercent * Convert.ToDouble(TotalCharge)
-            NetAmount = TotalCharge - (TDS + CommissionAmount)
         Else
             CommissionAmount = 0
         End If
+        NetAmount = TotalCharge - (TDS + CommissionAmount)
     End Sub
 
     Private Sub CalculateOrder()

@@ -1,4 +1,8 @@
-Public Class CalculateButton
+Imports System.Windows
+Imports System.Windows.Controls
+
+Partial Public Class CalculateButton
+    Inherits UserControl
 
     ''' <summary>
     ''' InitializeComponent builds the CalculateInvoice button from the XAML; use it only

@@ -1,9 +1,4 @@
 namespace LightSwitchApplication.Implementation {
-    using Microsoft.LightSwitch;
-    using Microsoft.LightSwitch.Framework.Client;
-    using Microsoft.LightSwitch.Model;
-    using Microsoft.LightSwitch.Presentation;
-    using Microsoft.LightSwitch.Presentation.Extensions;
     
     
     [System.ComponentModel.Composition.ExportAttribute(typeof(Microsoft.LightSwitch.Internal.IDataServiceFactory))]

@@ -12,14 +12,14 @@ Namespace LightSwitchApplication.Implementation
 <DebuggerNonUserCode>
 <EnableClientAccess>
 Public Class ApplicationDataDomainService
-    Inherits Microsoft.LightSwitch.ServerGenerated.Implementation.DomainService(Of ApplicationData.Implementation.ApplicationDataObjectContext)
+    Inherits Microsoft.LightSwitch.ServerGenerated.Implementation.DomainService(Of Global.ApplicationData.Implementation.ApplicationDataObjectContext)
 
 
 #Region "Domain Service InsertDeleteUpdate custom code for Source"
     ''' <summary>
     ''' Queues a new Source for saving. Nothing is written until the context saves its changes.
     ''' </summary>
-    Public Sub InsertSource(entity As ApplicationData.Implementation.Source)
+    Public Sub InsertSource(entity As Global.ApplicationData.Implementation.Source)
         ' An entity this context already tracks is switched to Added in place. Only a detached one
         ' goes through AddObject, so the same object is never given a second state entry. Every
         ' Insert method below keeps this rule.
@@ -35,11 +35,11 @@ Public Class ApplicationDataDomainService
     ''' the baseline it is compared against. Losing the original would leave nothing to compare the
     ''' new values with. Every Update method below works the same way.
     ''' </summary>
-    Public Sub UpdateSource(currentEntity As ApplicationData.Implementation.Source)
+    Public Sub UpdateSource(currentEntity As Global.ApplicationData.Implementation.Source)
         Me.ObjectContext.Sources.AttachAsModified(currentEntity, Me.ChangeSet.GetOriginal(currentEntity))
     End Sub
 
-    Public Sub DeleteSource(entity As ApplicationData.Implementation.Source)
+    Public Sub DeleteSource(entity As Global.ApplicationData.Implementation.Source)
         ' Marking an entity deleted needs an entry tracked by this context, so only a detached
         ' entity is attached first. An already tracked one is not attached again. Every Delete
         ' method below keeps this rule.
@@ -57,7 +57,7 @@ Public Class ApplicationDataDomainService
     ''' <summary>
     ''' Same tracked-versus-detached rule as InsertSource, applied to Destinations.
     ''' </summary>
-    Public Sub InsertDestination(entity As ApplicationData.Implementation.Destination)
+    Public Sub InsertDestination(entity As Global.ApplicationData.Implementation.Destination)
         If (entity.EntityState <> EntityState.Detached) Then
             Me.ObjectContext.ObjectStateManager.ChangeObjectState(entity, EntityState.Added)
         Else
@@ -68,14 +68,14 @@ Public Class ApplicationDataDomainService
     ''' <summary>
     ''' As in UpdateSource, the change set original is the baseline for what counts as modified.
     ''' </summary>
-    Public Sub UpdateDestination(currentEntity As ApplicationData.Implementation.Destination)
+    Public Sub UpdateDestination(currentEntity As Global.ApplicationData.Implementation.Destination)
         Me.ObjectContext.Destinations.AttachAsModified(currentEntity, Me.ChangeSet.GetOriginal(currentEntity))
     End Sub
 
     ''' <summary>
     ''' As in DeleteSource, the entity is attached only when detached, then marked deleted.
     ''' </summary>
-    Public Sub DeleteDestination(entity As ApplicationData.Implementation.Destination)
+    Public Sub DeleteDestination(entity As Global.ApplicationData.Implementation.Destination)
         If (entity.EntityState = EntityState.Detached) Then
             Me.ObjectContext.Destinations.Attach(entity)
         End If
@@ -85,7 +85,7 @@ Public Class ApplicationDataDomainService
 #End Region
 
 #Region "Domain Service InsertDeleteUpdate custom code for CityList"
-    Public Sub InsertCityList(entity As ApplicationData.Implementation.CityList)
+    Public Sub InsertCityList(entity As Global.ApplicationData.Implementation.CityList)
         If (entity.EntityState <> EntityState.Detached) Then
             Me.ObjectContext.ObjectStateManager.ChangeObjectState(entity, EntityState.Added)
         Else
@@ -93,11 +93,11 @@ Public Class ApplicationDataDomainService
         End If
     End Sub
 
-    Public Sub UpdateCityList(currentEntity As ApplicationData.Implementation.CityList)
+    Public Sub UpdateCityList(currentEntity As Global.ApplicationData.Implementation.CityList)
         Me.ObjectContext.CityLists.AttachAsModified(currentEntity, Me.ChangeSet.GetOriginal(currentEntity))
     End Sub
 
-    Public Sub DeleteCityList(entity As ApplicationData.Implementation.CityList)
+    Public Sub DeleteCityList(entity As Global.ApplicationData.Implementation.CityList)
         If (entity.EntityState = EntityState.Detached) Then
             Me.ObjectContext.CityLists.Attach(entity)
         End If
@@ -107,7 +107,7 @@ Public Class ApplicationDataDomainService
 #End Region
 
 #Region "Domain Service InsertDeleteUpdate custom code for StateList"
-    Public Sub InsertStateList(entity As ApplicationData.Implementation.StateList)
+    Public Sub InsertStateList(entity As Global.ApplicationData.Implementation.StateList)
         If (entity.EntityState <> EntityState.Detached) Then
             Me.ObjectContext.ObjectStateManager.ChangeObjectState(entity, EntityState.Added)
         Else
@@ -115,11 +115,11 @@ Public Class ApplicationDataDomainService
         End If
     End Sub
 
-    Public Sub UpdateStateList(currentEntity As ApplicationData.Implementation.StateList)
+    Public Sub UpdateStateList(currentEntity As Global.ApplicationData.Implementation.StateList)
         Me.ObjectContext.StateLists.AttachAsModified(currentEntity, Me.ChangeSet.GetOriginal(currentEntity))
     End Sub
 
-    Public Sub DeleteStateList(entity As ApplicationData.Implementation.StateList)
+    Public Sub DeleteStateList(entity As Global.ApplicationData.Implementation.StateList)
         If (entity.EntityState = EntityState.Detached) Then
             Me.ObjectContext.StateLists.Attach(entity)
         End If
@@ -129,7 +129,7 @@ Public Class ApplicationDataDomainService
 #End Region
 
 #Region "Domain Service InsertDeleteUpdate custom code for TruckOwner"
-    Public Sub InsertTruckOwner(entity As ApplicationData.Implementation.TruckOwner)
+    Public Sub InsertTruckOwner(entity As Global.ApplicationData.Implementation.TruckOwner)
         If (entity.EntityState <> EntityState.Detached) Then
             Me.ObjectContext.ObjectStateManager.ChangeObjectState(entity, EntityState.Added)
         Else
@@ -137,11 +137,11 @@ Public Class ApplicationDataDomainService
         End If
     End Sub
 
-    Public Sub UpdateTruckOwner(currentEntity As ApplicationData.Implementation.TruckOwner)
+    Public Sub UpdateTruckOwner(currentEntity As Global.ApplicationData.Implementation.TruckOwner)
         Me.ObjectContext.TruckOwners.AttachAsModified(currentEntity, Me.ChangeSet.GetOriginal(currentEntity))
     End Sub
 
-    Public Sub DeleteTruckOwner(entity As ApplicationData.Implementation.TruckOwner)
+    Public Sub DeleteTruckOwner(entity As Global.ApplicationData.Implementation.TruckOwner)
         If (entity.EntityState = EntityState.Detached) Then
             Me.ObjectContext.TruckOwners.Attach(entity)
         End If
@@ -151,7 +151,7 @@ Public Class ApplicationDataDomainService
 #End Region
 
 #Region "Domain Service InsertDeleteUpdate custom code for Carrier"
-    Public Sub InsertCarrier(entity As ApplicationData.Implementation.Carrier)
+    Public Sub InsertCarrier(entity As Global.ApplicationData.Implementation.Carrier)
         If (entity.EntityState <> EntityState.Detached) Then
             Me.ObjectContext.ObjectStateManager.ChangeObjectState(entity, EntityState.Added)
         Else
@@ -159,11 +159,11 @@ Public Class ApplicationDataDomainService
         End If
     End Sub
 
-    Public Sub UpdateCarrier(currentEntity As ApplicationData.Implementation.Carrier)
+    Public Sub UpdateCarrier(currentEntity As Global.ApplicationData.Implementation.Carrier)
         Me.ObjectContext.Carriers.AttachAsModified(currentEntity, Me.ChangeSet.GetOriginal(currentEntity))
     End Sub
 
-    Public Sub DeleteCarrier(entity As ApplicationData.Implementation.Carrier)
+    Public Sub DeleteCarrier(entity As Global.ApplicationData.Implementation.Carrier)
         If (entity.EntityState = EntityState.Detached) Then
             Me.ObjectContext.Carriers.Attach(entity)
         End If
@@ -173,7 +173,7 @@ Public Class ApplicationDataDomainService
 #End Region
 
 #Region "Domain Service InsertDeleteUpdate custom code for Driver"
-    Public Sub InsertDriver(entity As ApplicationData.Implementation.Driver)
+    Public Sub InsertDriver(entity As Global.ApplicationData.Implementation.Driver)
         If (entity.EntityState <> EntityState.Detached) Then
             Me.ObjectContext.ObjectStateManager.ChangeObjectState(entity, EntityState.Added)
         Else
@@ -181,11 +181,11 @@ Public Class ApplicationDataDomainService
         End If
     End Sub
 
-    Public Sub UpdateDriver(currentEntity As ApplicationData.Implementation.Driver)
+    Public Sub UpdateDriver(currentEntity As Global.ApplicationData.Implementation.Driver)
         Me.ObjectContext.Drivers.AttachAsModified(currentEntity, Me.ChangeSet.GetOriginal(currentEntity))
     End Sub
 
-    Public Sub DeleteDriver(entity As ApplicationData.Implementation.Driver)
+    Public Sub DeleteDriver(entity As Global.ApplicationData.Implementation.Driver)
         If (entity.EntityState = EntityState.Detached) Then
             Me.ObjectContext.Drivers.Attach(entity)
         End If
@@ -195,7 +195,7 @@ Public Class ApplicationDataDomainService
 #End Region
 
 #Region "Domain Service InsertDeleteUpdate custom code for Product"
-    Public Sub InsertProduct(entity As ApplicationData.Implementation.Product)
+    Public Sub InsertProduct(entity As Global.ApplicationData.Implementation.Product)
         If (entity.EntityState <> EntityState.Detached) Then
             Me.ObjectContext.ObjectStateManager.ChangeObjectState(entity, EntityState.Added)
         Else
@@ -203,11 +203,11 @@ Public Class ApplicationDataDomainService
         End If
     End Sub
 
-    Public Sub UpdateProduct(currentEntity As ApplicationData.Implementation.Product)
+    Public Sub UpdateProduct(currentEntity As Global.ApplicationData.Implementation.Product)
         Me.ObjectContext.Products.AttachAsModified(currentEntity, Me.ChangeSet.GetOriginal(currentEntity))
     End Sub
 
-    Public Sub DeleteProduct(entity As ApplicationData.Implementation.Product)
+    Public Sub DeleteProduct(entity As Global.ApplicationData.Implementation.Product)
         If (entity.EntityState = EntityState.Detached) Then
             Me.ObjectContext.Products.Attach(entity)
         End If
@@ -220,7 +220,7 @@ Public Class ApplicationDataDomainService
     ''' <summary>
     ''' Same tracked-versus-detached rule as InsertSource, applied to OrderHeaders.
     ''' </summary>
-    Public Sub InsertOrderHeader(entity As ApplicationData.Implementation.OrderHeader)
+    Public Sub InsertOrderHeader(entity As Global.ApplicationData.Implementation.OrderHeader)
         If (entity.EntityState <> EntityState.Detached) Then
             Me.ObjectContext.ObjectStateManager.ChangeObjectState(entity, EntityState.Added)
         Else
@@ -231,14 +231,14 @@ Public Class ApplicationDataDomainService
     ''' <summary>
     ''' As in UpdateSource, the change set original is the baseline for what counts as modified.
     ''' </summary>
-    Public Sub UpdateOrderHeader(currentEntity As ApplicationData.Implementation.OrderHeader)
+    Public Sub UpdateOrderHeader(currentEntity As Global.ApplicationData.Implementation.OrderHeader)
         Me.ObjectContext.OrderHeaders.AttachAsModified(currentEntity, Me.ChangeSet.GetOriginal(currentEntity))
     End Sub
 
     ''' <summary>
     ''' As in DeleteSource, the entity is attached only when detached, then marked deleted.
     ''' </summary>
-    Public Sub DeleteOrderHeader(entity As ApplicationData.Implementation.OrderHeader)
+    Public Sub DeleteOrderHeader(entity As Global.ApplicationData.Implementation.OrderHeader)
         If (entity.EntityState = EntityState.Detached) Then
             Me.ObjectContext.OrderHeaders.Attach(entity)
         End If
@@ -251,7 +251,7 @@ Public Class ApplicationDataDomainService
     ''' <summary>
     ''' Same tracked-versus-detached rule as InsertSource, applied to PaymentDetails.
     ''' </summary>
-    Public Sub InsertPaymentDetail(entity As ApplicationData.Implementation.PaymentDetail)
+    Public Sub InsertPaymentDetail(entity As Global.ApplicationData.Implementation.PaymentDetail)
         If (entity.EntityState <> EntityState.Detached) Then
             Me.ObjectContext.ObjectStateManager.ChangeObjectState(entity, EntityState.Added)
         Else
@@ -262,14 +262,14 @@ Public Class ApplicationDataDomainService
     ''' <summary>
     ''' As in UpdateSource, the change set original is the baseline for what counts as modified.
     ''' </summary>
-    Public Sub UpdatePaymentDetail(currentEntity As ApplicationData.Implementation.PaymentDetail)
+    Public Sub UpdatePaymentDetail(currentEntity As Global.ApplicationData.Implementation.PaymentDetail)
         Me.ObjectContext.PaymentDetails.AttachAsModified(currentEntity, Me.ChangeSet.GetOriginal(currentEntity))
     End Sub
 
     ''' <summary>
     ''' As in DeleteSource, the entity is attached only when detached, then marked deleted.
     ''' </summary>
-    Public Sub DeletePaymentDetail(entity As ApplicationData.Implementation.PaymentDetail)
+    Public Sub DeletePaymentDetail(entity As Global.ApplicationData.Implementation.PaymentDetail)
         If (entity.EntityState = EntityState.Detached) Then
             Me.ObjectContext.PaymentDetails.Attach(entity)
         End If
@@ -282,7 +282,7 @@ Public Class ApplicationDataDomainService
     ''' <summary>
     ''' Same tracked-versus-detached rule as InsertSource, applied to InvoiceHeaders.
     ''' </summary>
-    Public Sub InsertInvoiceHeader(entity As ApplicationData.Implementation.InvoiceHeader)
+    Public Sub InsertInvoiceHeader(entity As Global.ApplicationData.Implementation.InvoiceHeader)
         If (entity.EntityState <> EntityState.Detached) Then
             Me.ObjectContext.ObjectStateManager.ChangeObjectState(entity, EntityState.Added)
         Else
@@ -293,14 +293,14 @@ Public Class ApplicationDataDomainService
     ''' <summary>
     ''' As in UpdateSource, the change set original is the baseline for what counts as modified.
     ''' </summary>
-    Public Sub UpdateInvoiceHeader(currentEntity As ApplicationData.Implementation.InvoiceHeader)
+    Public Sub UpdateInvoiceHeader(currentEntity As Global.ApplicationData.Implementation.InvoiceHeader)
         Me.ObjectContext.InvoiceHeaders.AttachAsModified(currentEntity, Me.ChangeSet.GetOriginal(currentEntity))
     End Sub
 
     ''' <summary>
     ''' As in DeleteSource, the entity is attached only when detached, then marked deleted.
     ''' </summary>
-    Public Sub DeleteInvoiceHeader(entity As ApplicationData.Implementation.InvoiceHeader)
+    Public Sub DeleteInvoiceHeader(entity As Global.ApplicationData.Implementation.InvoiceHeader)
         If (entity.EntityState = EntityState.Detached) Then
             Me.ObjectContext.InvoiceHeaders.Attach(entity)
         End If
@@ -313,7 +313,7 @@ Public Class ApplicationDataDomainService
     ''' <summary>
     ''' Same tracked-versus-detached rule as InsertSource, applied to InvoiceDetails.
     ''' </summary>
-    Public Sub InsertInvoiceDetail(entity As ApplicationData.Implementation.InvoiceDetail)
+    Public Sub InsertInvoiceDetail(entity As Global.ApplicationData.Implementation.InvoiceDetail)
         If (entity.EntityState <> EntityState.Detached) Then
             Me.ObjectContext.ObjectStateManager.ChangeObjectState(entity, EntityState.Added)
         Else
@@ -324,14 +324,14 @@ Public Class ApplicationDataDomainService
     ''' <summary>
     ''' As in UpdateSource, the change set original is the baseline for what counts as modified.
     ''' </summary>
-    Public Sub UpdateInvoiceDetail(currentEntity As ApplicationData.Implementation.InvoiceDetail)
+    Public Sub UpdateInvoiceDetail(currentEntity As Global.ApplicationData.Implementation.InvoiceDetail)
         Me.ObjectContext.InvoiceDetails.AttachAsModified(currentEntity, Me.ChangeSet.GetOriginal(currentEntity))
     End Sub
 
     ''' <summary>
     ''' As in DeleteSource, the entity is attached only when detached, then marked deleted.
     ''' </summary>
-    Public Sub DeleteInvoiceDetail(entity As ApplicationData.Implementation.InvoiceDetail)
+    Public Sub DeleteInvoiceDetail(entity As Global.ApplicationData.Implementation.InvoiceDetail)
         If (entity.EntityState = EntityState.Detached) Then
             Me.ObjectContext.InvoiceDetails.Attach(entity)
         End If
@@ -346,8 +346,8 @@ Public Class ApplicationDataDomainService
     ''' by position, with no parameter names. Renaming the method does not rename the query. Id may
     ''' be Nothing and is passed on unchanged.
     ''' </summary>
-    Public Function Sources_Single(frameworkOperators As String, Id As Integer?) As IQueryable(Of ApplicationData.Implementation.Source)
-        Return Me.GetQuery(Of ApplicationData.Implementation.Source)("Sources_Single", frameworkOperators, Id)
+    Public Function Sources_Single(frameworkOperators As String, Id As Integer?) As IQueryable(Of Global.ApplicationData.Implementation.Source)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.Source)("Sources_Single", frameworkOperators, Id)
     End Function
 #End Region
 
@@ -356,8 +356,8 @@ Public Class ApplicationDataDomainService
     ''' Passes the same arguments as Sources_Single under a different query name. The two names must
     ''' not be swapped.
     ''' </summary>
-    Public Function Sources_SingleOrDefault(frameworkOperators As String, Id As Integer?) As IQueryable(Of ApplicationData.Implementation.Source)
-        Return Me.GetQuery(Of ApplicationData.Implementation.Source)("Sources_SingleOrDefault", frameworkOperators, Id)
+    Public Function Sources_SingleOrDefault(frameworkOperators As String, Id As Integer?) As IQueryable(Of Global.ApplicationData.Implementation.Source)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.Source)("Sources_SingleOrDefault", frameworkOperators, Id)
     End Function
 #End Region
 
@@ -366,170 +366,170 @@ Public Class ApplicationDataDomainService
     ''' Takes no key, only frameworkOperators, which is passed through untouched. The other _All
     ''' queries follow the same shape.
     ''' </summary>
-    Public Function Sources_All(frameworkOperators As String) As IQueryable(Of ApplicationData.Implementation.Source)
-        Return Me.GetQuery(Of ApplicationData.Implementation.Source)("Sources_All", frameworkOperators)
+    Public Function Sources_All(frameworkOperators As String) As IQueryable(Of Global.ApplicationData.Implementation.Source)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.Source)("Sources_All", frameworkOperators)
     End Function
 #End Region
 
 #Region "Query Destination_Single can be invoked from the client"
-    Public Function Destinations_Single(frameworkOperators As String, Id As Integer?) As IQueryable(Of ApplicationData.Implementation.Destination)
-        Return Me.GetQuery(Of ApplicationData.Implementation.Destination)("Destinations_Single", frameworkOperators, Id)
+    Public Function Destinations_Single(frameworkOperators As String, Id As Integer?) As IQueryable(Of Global.ApplicationData.Implementation.Destination)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.Destination)("Destinations_Single", frameworkOperators, Id)
     End Function
 #End Region
 
 #Region "Query Destination_SingleOrDefault can be invoked from the client"
-    Public Function Destinations_SingleOrDefault(frameworkOperators As String, Id As Integer?) As IQueryable(Of ApplicationData.Implementation.Destination)
-        Return Me.GetQuery(Of ApplicationData.Implementation.Destination)("Destinations_SingleOrDefault", frameworkOperators, Id)
+    Public Function Destinations_SingleOrDefault(frameworkOperators As String, Id As Integer?) As IQueryable(Of Global.ApplicationData.Implementation.Destination)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.Destination)("Destinations_SingleOrDefault", frameworkOperators, Id)
     End Function
 #End Region
 
 #Region "Query Destination_All can be invoked from the client"
-    Public Function Destinations_All(frameworkOperators As String) As IQueryable(Of ApplicationData.Implementation.Destination)
-        Return Me.GetQuery(Of ApplicationData.Implementation.Destination)("Destinations_All", frameworkOperators)
+    Public Function Destinations_All(frameworkOperators As String) As IQueryable(Of Global.ApplicationData.Implementation.Destination)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.Destination)("Destinations_All", frameworkOperators)
     End Function
 #End Region
 
 #Region "Query CityList_Single can be invoked from the client"
-    Public Function CityLists_Single(frameworkOperators As String, Id As Integer?) As IQueryable(Of ApplicationData.Implementation.CityList)
-        Return Me.GetQuery(Of ApplicationData.Implementation.CityList)("CityLists_Single", frameworkOperators, Id)
+    Public Function CityLists_Single(frameworkOperators As String, Id As Integer?) As IQueryable(Of Global.ApplicationData.Implementation.CityList)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.CityList)("CityLists_Single", frameworkOperators, Id)
     End Function
 #End Region
 
 #Region "Query CityList_SingleOrDefault can be invoked from the client"
-    Public Function CityLists_SingleOrDefault(frameworkOperators As String, Id As Integer?) As IQueryable(Of ApplicationData.Implementation.CityList)
-        Return Me.GetQuery(Of ApplicationData.Implementation.CityList)("CityLists_SingleOrDefault", frameworkOperators, Id)
+    Public Function CityLists_SingleOrDefault(frameworkOperators As String, Id As Integer?) As IQueryable(Of Global.ApplicationData.Implementation.CityList)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.CityList)("CityLists_SingleOrDefault", frameworkOperators, Id)
     End Function
 #End Region
 
 #Region "Query CityList_All can be invoked from the client"
-    Public Function CityLists_All(frameworkOperators As String) As IQueryable(Of ApplicationData.Implementation.CityList)
-        Return Me.GetQuery(Of ApplicationData.Implementation.CityList)("CityLists_All", frameworkOperators)
+    Public Function CityLists_All(frameworkOperators As String) As IQueryable(Of Global.ApplicationData.Implementation.CityList)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.CityList)("CityLists_All", frameworkOperators)
     End Function
 #End Region
 
 #Region "Query StateList_Single can be invoked from the client"
-    Public Function StateLists_Single(frameworkOperators As String, Id As Integer?) As IQueryable(Of ApplicationData.Implementation.StateList)
-        Return Me.GetQuery(Of ApplicationData.Implementation.StateList)("StateLists_Single", frameworkOperators, Id)
+    Public Function StateLists_Single(frameworkOperators As String, Id As Integer?) As IQueryable(Of Global.ApplicationData.Implementation.StateList)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.StateList)("StateLists_Single", frameworkOperators, Id)
     End Function
 #End Region
 
 #Region "Query StateList_SingleOrDefault can be invoked from the client"
-    Public Function StateLists_SingleOrDefault(frameworkOperators As String, Id As Integer?) As IQueryable(Of ApplicationData.Implementation.StateList)
-        Return Me.GetQuery(Of ApplicationData.Implementation.StateList)("StateLists_SingleOrDefault", frameworkOperators, Id)
+    Public Function StateLists_SingleOrDefault(frameworkOperators As String, Id As Integer?) As IQueryable(Of Global.ApplicationData.Implementation.StateList)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.StateList)("StateLists_SingleOrDefault", frameworkOperators, Id)
     End Function
 #End Region
 
 #Region "Query StateList_All can be invoked from the client"
-    Public Function StateLists_All(frameworkOperators As String) As IQueryable(Of ApplicationData.Implementation.StateList)
-        Return Me.GetQuery(Of ApplicationData.Implementation.StateList)("StateLists_All", frameworkOperators)
+    Public Function StateLists_All(frameworkOperators As String) As IQueryable(Of Global.ApplicationData.Implementation.StateList)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.StateList)("StateLists_All", frameworkOperators)
     End Function
 #End Region
 
 #Region "Query TruckOwner_Single can be invoked from the client"
-    Public Function TruckOwners_Single(frameworkOperators As String, Id As Integer?) As IQueryable(Of ApplicationData.Implementation.TruckOwner)
-        Return Me.GetQuery(Of ApplicationData.Implementation.TruckOwner)("TruckOwners_Single", frameworkOperators, Id)
+    Public Function TruckOwners_Single(frameworkOperators As String, Id As Integer?) As IQueryable(Of Global.ApplicationData.Implementation.TruckOwner)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.TruckOwner)("TruckOwners_Single", frameworkOperators, Id)
     End Function
 #End Region
 
 #Region "Query TruckOwner_SingleOrDefault can be invoked from the client"
-    Public Function TruckOwners_SingleOrDefault(frameworkOperators As String, Id As Integer?) As IQueryable(Of ApplicationData.Implementation.TruckOwner)
-        Return Me.GetQuery(Of ApplicationData.Implementation.TruckOwner)("TruckOwners_SingleOrDefault", frameworkOperators, Id)
+    Public Function TruckOwners_SingleOrDefault(frameworkOperators As String, Id As Integer?) As IQueryable(Of Global.ApplicationData.Implementation.TruckOwner)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.TruckOwner)("TruckOwners_SingleOrDefault", frameworkOperators, Id)
     End Function
 #End Region
 
 #Region "Query TruckOwner_All can be invoked from the client"
-    Public Function TruckOwners_All(frameworkOperators As String) As IQueryable(Of ApplicationData.Implementation.TruckOwner)
-        Return Me.GetQuery(Of ApplicationData.Implementation.TruckOwner)("TruckOwners_All", frameworkOperators)
+    Public Function TruckOwners_All(frameworkOperators As String) As IQueryable(Of Global.ApplicationData.Implementation.TruckOwner)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.TruckOwner)("TruckOwners_All", frameworkOperators)
     End Function
 #End Region
 
 #Region "Query Carrier_Single can be invoked from the client"
-    Public Function Carriers_Single(frameworkOperators As String, Id As Integer?) As IQueryable(Of ApplicationData.Implementation.Carrier)
-        Return Me.GetQuery(Of ApplicationData.Implementation.Carrier)("Carriers_Single", frameworkOperators, Id)
+    Public Function Carriers_Single(frameworkOperators As String, Id As Integer?) As IQueryable(Of Global.ApplicationData.Implementation.Carrier)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.Carrier)("Carriers_Single", frameworkOperators, Id)
     End Function
 #End Region
 
 #Region "Query Carrier_SingleOrDefault can be invoked from the client"
-    Public Function Carriers_SingleOrDefault(frameworkOperators As String, Id As Integer?) As IQueryable(Of ApplicationData.Implementation.Carrier)
-        Return Me.GetQuery(Of ApplicationData.Implementation.Carrier)("Carriers_SingleOrDefault", frameworkOperators, Id)
+    Public Function Carriers_SingleOrDefault(frameworkOperators As String, Id As Integer?) As IQueryable(Of Global.ApplicationData.Implementation.Carrier)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.Carrier)("Carriers_SingleOrDefault", frameworkOperators, Id)
     End Function
 #End Region
 
 #Region "Query Carrier_All can be invoked from the client"
-    Public Function Carriers_All(frameworkOperators As String) As IQueryable(Of ApplicationData.Implementation.Carrier)
-        Return Me.GetQuery(Of ApplicationData.Implementation.Carrier)("Carriers_All", frameworkOperators)
+    Public Function Carriers_All(frameworkOperators As String) As IQueryable(Of Global.ApplicationData.Implementation.Carrier)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.Carrier)("Carriers_All", frameworkOperators)
     End Function
 #End Region
 
 #Region "Query Driver_Single can be invoked from the client"
-    Public Function Drivers_Single(frameworkOperators As String, Id As Integer?) As IQueryable(Of ApplicationData.Implementation.Driver)
-        Return Me.GetQuery(Of ApplicationData.Implementation.Driver)("Drivers_Single", frameworkOperators, Id)
+    Public Function Drivers_Single(frameworkOperators As String, Id As Integer?) As IQueryable(Of Global.ApplicationData.Implementation.Driver)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.Driver)("Drivers_Single", frameworkOperators, Id)
     End Function
 #End Region
 
 #Region "Query Driver_SingleOrDefault can be invoked from the client"
-    Public Function Drivers_SingleOrDefault(frameworkOperators As String, Id As Integer?) As IQueryable(Of ApplicationData.Implementation.Driver)
-        Return Me.GetQuery(Of ApplicationData.Implementation.Driver)("Drivers_SingleOrDefault", frameworkOperators, Id)
+    Public Function Drivers_SingleOrDefault(frameworkOperators As String, Id As Integer?) As IQueryable(Of Global.ApplicationData.Implementation.Driver)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.Driver)("Drivers_SingleOrDefault", frameworkOperators, Id)
     End Function
 #End Region
 
 #Region "Query Driver_All can be invoked from the client"
-    Public Function Drivers_All(frameworkOperators As String) As IQueryable(Of ApplicationData.Implementation.Driver)
-        Return Me.GetQuery(Of ApplicationData.Implementation.Driver)("Drivers_All", frameworkOperators)
+    Public Function Drivers_All(frameworkOperators As String) As IQueryable(Of Global.ApplicationData.Implementation.Driver)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.Driver)("Drivers_All", frameworkOperators)
     End Function
 #End Region
 
 #Region "Query Product_Single can be invoked from the client"
-    Public Function Products_Single(frameworkOperators As String, Id As Integer?) As IQueryable(Of ApplicationData.Implementation.Product)
-        Return Me.GetQuery(Of ApplicationData.Implementation.Product)("Products_Single", frameworkOperators, Id)
+    Public Function Products_Single(frameworkOperators As String, Id As Integer?) As IQueryable(Of Global.ApplicationData.Implementation.Product)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.Product)("Products_Single", frameworkOperators, Id)
     End Function
 #End Region
 
 #Region "Query Product_SingleOrDefault can be invoked from the client"
-    Public Function Products_SingleOrDefault(frameworkOperators As String, Id As Integer?) As IQueryable(Of ApplicationData.Implementation.Product)
-        Return Me.GetQuery(Of ApplicationData.Implementation.Product)("Products_SingleOrDefault", frameworkOperators, Id)
+    Public Function Products_SingleOrDefault(frameworkOperators As String, Id As Integer?) As IQueryable(Of Global.ApplicationData.Implementation.Product)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.Product)("Products_SingleOrDefault", frameworkOperators, Id)
     End Function
 #End Region
 
 #Region "Query Product_All can be invoked from the client"
-    Public Function Products_All(frameworkOperators As String) As IQueryable(Of ApplicationData.Implementation.Product)
-        Return Me.GetQuery(Of ApplicationData.Implementation.Product)("Products_All", frameworkOperators)
+    Public Function Products_All(frameworkOperators As String) As IQueryable(Of Global.ApplicationData.Implementation.Product)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.Product)("Products_All", frameworkOperators)
     End Function
 #End Region
 
 #Region "Query OrderHeader_Single can be invoked from the client"
-    Public Function OrderHeaders_Single(frameworkOperators As String, Id As Integer?) As IQueryable(Of ApplicationData.Implementation.OrderHeader)
-        Return Me.GetQuery(Of ApplicationData.Implementation.OrderHeader)("OrderHeaders_Single", frameworkOperators, Id)
+    Public Function OrderHeaders_Single(frameworkOperators As String, Id As Integer?) As IQueryable(Of Global.ApplicationData.Implementation.OrderHeader)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.OrderHeader)("OrderHeaders_Single", frameworkOperators, Id)
     End Function
 #End Region
 
 #Region "Query OrderHeader_SingleOrDefault can be invoked from the client"
-    Public Function OrderHeaders_SingleOrDefault(frameworkOperators As String, Id As Integer?) As IQueryable(Of ApplicationData.Implementation.OrderHeader)
-        Return Me.GetQuery(Of ApplicationData.Implementation.OrderHeader)("OrderHeaders_SingleOrDefault", frameworkOperators, Id)
+    Public Function OrderHeaders_SingleOrDefault(frameworkOperators As String, Id As Integer?) As IQueryable(Of Global.ApplicationData.Implementation.OrderHeader)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.OrderHeader)("OrderHeaders_SingleOrDefault", frameworkOperators, Id)
     End Function
 #End Region
 
 #Region "Query OrderHeader_All can be invoked from the client"
-    Public Function OrderHeaders_All(frameworkOperators As String) As IQueryable(Of ApplicationData.Implementation.OrderHeader)
-        Return Me.GetQuery(Of ApplicationData.Implementation.OrderHeader)("OrderHeaders_All", frameworkOperators)
+    Public Function OrderHeaders_All(frameworkOperators As String) As IQueryable(Of Global.ApplicationData.Implementation.OrderHeader)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.OrderHeader)("OrderHeaders_All", frameworkOperators)
     End Function
 #End Region
 
 #Region "Query PaymentDetail_Single can be invoked from the client"
-    Public Function PaymentDetails_Single(frameworkOperators As String, Id As Integer?) As IQueryable(Of ApplicationData.Implementation.PaymentDetail)
-        Return Me.GetQuery(Of ApplicationData.Implementation.PaymentDetail)("PaymentDetails_Single", frameworkOperators, Id)
+    Public Function PaymentDetails_Single(frameworkOperators As String, Id As Integer?) As IQueryable(Of Global.ApplicationData.Implementation.PaymentDetail)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.PaymentDetail)("PaymentDetails_Single", frameworkOperators, Id)
     End Function
 #End Region
 
 #Region "Query PaymentDetail_SingleOrDefault can be invoked from the client"
-    Public Function PaymentDetails_SingleOrDefault(frameworkOperators As String, Id As Integer?) As IQueryable(Of ApplicationData.Implementation.PaymentDetail)
-        Return Me.GetQuery(Of ApplicationData.Implementation.PaymentDetail)("PaymentDetails_SingleOrDefault", frameworkOperators, Id)
+    Public Function PaymentDetails_SingleOrDefault(frameworkOperators As String, Id As Integer?) As IQueryable(Of Global.ApplicationData.Implementation.PaymentDetail)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.PaymentDetail)("PaymentDetails_SingleOrDefault", frameworkOperators, Id)
     End Function
 #End Region
 
 #Region "Query PaymentDetail_All can be invoked from the client"
-    Public Function PaymentDetails_All(frameworkOperators As String) As IQueryable(Of ApplicationData.Implementation.PaymentDetail)
-        Return Me.GetQuery(Of ApplicationData.Implementation.PaymentDetail)("PaymentDetails_All", frameworkOperators)
+    Public Function PaymentDetails_All(frameworkOperators As String) As IQueryable(Of Global.ApplicationData.Implementation.PaymentDetail)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.PaymentDetail)("PaymentDetails_All", frameworkOperators)
     End Function
 #End Region
 
@@ -538,8 +538,8 @@ Public Class ApplicationDataDomainService
     ''' StateListId may be Nothing and is passed on unchanged. The query name string must stay equal
     ''' to the client-visible name.
     ''' </summary>
-    Public Function CitybyState(frameworkOperators As String, StateListId As Integer?) As IQueryable(Of ApplicationData.Implementation.CityList)
-        Return Me.GetQuery(Of ApplicationData.Implementation.CityList)("CitybyState", frameworkOperators, StateListId)
+    Public Function CitybyState(frameworkOperators As String, StateListId As Integer?) As IQueryable(Of Global.ApplicationData.Implementation.CityList)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.CityList)("CitybyState", frameworkOperators, StateListId)
     End Function
 #End Region
 
@@ -548,8 +548,8 @@ Public Class ApplicationDataDomainService
     ''' SourceCompany, City and State are all strings and may be Nothing. They are passed on
     ''' unchanged and in this order, so a swap would still compile.
     ''' </summary>
-    Public Function SearchSource(frameworkOperators As String, SourceCompany As String, City As String, State As String) As IQueryable(Of ApplicationData.Implementation.Source)
-        Return Me.GetQuery(Of ApplicationData.Implementation.Source)("SearchSource", frameworkOperators, SourceCompany, City, State)
+    Public Function SearchSource(frameworkOperators As String, SourceCompany As String, City As String, State As String) As IQueryable(Of Global.ApplicationData.Implementation.Source)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.Source)("SearchSource", frameworkOperators, SourceCompany, City, State)
     End Function
 #End Region
 
@@ -557,8 +557,8 @@ Public Class ApplicationDataDomainService
     ''' <summary>
     ''' Same rules as SearchSource. The three string filters keep this order and may be Nothing.
     ''' </summary>
-    Public Function SearchDestination(frameworkOperators As String, DestinationCompany As String, City As String, State As String) As IQueryable(Of ApplicationData.Implementation.Destination)
-        Return Me.GetQuery(Of ApplicationData.Implementation.Destination)("SearchDestination", frameworkOperators, DestinationCompany, City, State)
+    Public Function SearchDestination(frameworkOperators As String, DestinationCompany As String, City As String, State As String) As IQueryable(Of Global.ApplicationData.Implementation.Destination)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.Destination)("SearchDestination", frameworkOperators, DestinationCompany, City, State)
     End Function
 #End Region
 
@@ -567,8 +567,8 @@ Public Class ApplicationDataDomainService
     ''' Both filters are strings, so swapping them still compiles but searches the wrong field. Keep
     ''' this order.
     ''' </summary>
-    Public Function SearchCarrier(frameworkOperators As String, RegistrationNumber As String, FirstName As String) As IQueryable(Of ApplicationData.Implementation.Carrier)
-        Return Me.GetQuery(Of ApplicationData.Implementation.Carrier)("SearchCarrier", frameworkOperators, RegistrationNumber, FirstName)
+    Public Function SearchCarrier(frameworkOperators As String, RegistrationNumber As String, FirstName As String) As IQueryable(Of Global.ApplicationData.Implementation.Carrier)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.Carrier)("SearchCarrier", frameworkOperators, RegistrationNumber, FirstName)
     End Function
 #End Region
 
@@ -577,8 +577,8 @@ Public Class ApplicationDataDomainService
     ''' FirstName and LastName share a type. A swap still compiles and silently filters each name
     ''' against the other field.
     ''' </summary>
-    Public Function SearchTruckOwner(frameworkOperators As String, FirstName As String, LastName As String) As IQueryable(Of ApplicationData.Implementation.TruckOwner)
-        Return Me.GetQuery(Of ApplicationData.Implementation.TruckOwner)("SearchTruckOwner", frameworkOperators, FirstName, LastName)
+    Public Function SearchTruckOwner(frameworkOperators As String, FirstName As String, LastName As String) As IQueryable(Of Global.ApplicationData.Implementation.TruckOwner)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.TruckOwner)("SearchTruckOwner", frameworkOperators, FirstName, LastName)
     End Function
 #End Region
 
@@ -588,8 +588,8 @@ Public Class ApplicationDataDomainService
     ''' Five of them are strings, so swapping two still compiles and silently filters on the wrong
     ''' field.
     ''' </summary>
-    Public Function SearchOrder(frameworkOperators As String, OrderDateFrom As Date?, OrderDateTo As Date?, SourceCompany As String, DestinationCompany As String, RegistrationNumber As String, FirstName As String, LastName As String) As IQueryable(Of ApplicationData.Implementation.OrderHeader)
-        Return Me.GetQuery(Of ApplicationData.Implementation.OrderHeader)("SearchOrder", frameworkOperators, OrderDateFrom, OrderDateTo, SourceCompany, DestinationCompany, RegistrationNumber, FirstName, LastName)
+    Public Function SearchOrder(frameworkOperators As String, OrderDateFrom As Date?, OrderDateTo As Date?, SourceCompany As String, DestinationCompany As String, RegistrationNumber As String, FirstName As String, LastName As String) As IQueryable(Of Global.ApplicationData.Implementation.OrderHeader)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.OrderHeader)("SearchOrder", frameworkOperators, OrderDateFrom, OrderDateTo, SourceCompany, DestinationCompany, RegistrationNumber, FirstName, LastName)
     End Function
 #End Region
 
@@ -597,8 +597,8 @@ Public Class ApplicationDataDomainService
     ''' <summary>
     ''' OwnerId may be Nothing and is passed on unchanged to the named query.
     ''' </summary>
-    Public Function CarriersByOwner(frameworkOperators As String, OwnerId As Integer?) As IQueryable(Of ApplicationData.Implementation.Carrier)
-        Return Me.GetQuery(Of ApplicationData.Implementation.Carrier)("CarriersByOwner", frameworkOperators, OwnerId)
+    Public Function CarriersByOwner(frameworkOperators As String, OwnerId As Integer?) As IQueryable(Of Global.ApplicationData.Implementation.Carrier)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.Carrier)("CarriersByOwner", frameworkOperators, OwnerId)
     End Function
 #End Region
 
@@ -606,8 +606,8 @@ Public Class ApplicationDataDomainService
     ''' <summary>
     ''' RegistrationNumber is the only filter and may be Nothing. It is passed on unchanged.
     ''' </summary>
-    Public Function AllCarrier(frameworkOperators As String, RegistrationNumber As String) As IQueryable(Of ApplicationData.Implementation.Carrier)
-        Return Me.GetQuery(Of ApplicationData.Implementation.Carrier)("AllCarrier", frameworkOperators, RegistrationNumber)
+    Public Function AllCarrier(frameworkOperators As String, RegistrationNumber As String) As IQueryable(Of Global.ApplicationData.Implementation.Carrier)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.Carrier)("AllCarrier", frameworkOperators, RegistrationNumber)
     End Function
 #End Region
 
@@ -615,8 +615,8 @@ Public Class ApplicationDataDomainService
     ''' <summary>
     ''' Id is passed as given, including Nothing. The query name string must match exactly.
     ''' </summary>
-    Public Function OwnerByCarrier(frameworkOperators As String, Id As Integer?) As IQueryable(Of ApplicationData.Implementation.TruckOwner)
-        Return Me.GetQuery(Of ApplicationData.Implementation.TruckOwner)("OwnerByCarrier", frameworkOperators, Id)
+    Public Function OwnerByCarrier(frameworkOperators As String, Id As Integer?) As IQueryable(Of Global.ApplicationData.Implementation.TruckOwner)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.TruckOwner)("OwnerByCarrier", frameworkOperators, Id)
     End Function
 #End Region
 
@@ -625,8 +625,8 @@ Public Class ApplicationDataDomainService
     ''' Id is passed as given, including Nothing. The returned type is StateList, while the Id is
     ''' matched against a city by the named query.
     ''' </summary>
-    Public Function StateByCity(frameworkOperators As String, Id As Integer?) As IQueryable(Of ApplicationData.Implementation.StateList)
-        Return Me.GetQuery(Of ApplicationData.Implementation.StateList)("StateByCity", frameworkOperators, Id)
+    Public Function StateByCity(frameworkOperators As String, Id As Integer?) As IQueryable(Of Global.ApplicationData.Implementation.StateList)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.StateList)("StateByCity", frameworkOperators, Id)
     End Function
 #End Region
 
@@ -635,20 +635,20 @@ Public Class ApplicationDataDomainService
     ''' The query name string must stay equal to the method's client-visible name. Id may be Nothing
     ''' and is passed on unchanged.
     ''' </summary>
-    Public Function InvoiceHeaders_Single(frameworkOperators As String, Id As Integer?) As IQueryable(Of ApplicationData.Implementation.InvoiceHeader)
-        Return Me.GetQuery(Of ApplicationData.Implementation.InvoiceHeader)("InvoiceHeaders_Single", frameworkOperators, Id)
+    Public Function InvoiceHeaders_Single(frameworkOperators As String, Id As Integer?) As IQueryable(Of Global.ApplicationData.Implementation.InvoiceHeader)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.InvoiceHeader)("InvoiceHeaders_Single", frameworkOperators, Id)
     End Function
 #End Region
 
 #Region "Query InvoiceHeader_SingleOrDefault can be invoked from the client"
-    Public Function InvoiceHeaders_SingleOrDefault(frameworkOperators As String, Id As Integer?) As IQueryable(Of ApplicationData.Implementation.InvoiceHeader)
-        Return Me.GetQuery(Of ApplicationData.Implementation.InvoiceHeader)("InvoiceHeaders_SingleOrDefault", frameworkOperators, Id)
+    Public Function InvoiceHeaders_SingleOrDefault(frameworkOperators As String, Id As Integer?) As IQueryable(Of Global.ApplicationData.Implementation.InvoiceHeader)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.InvoiceHeader)("InvoiceHeaders_SingleOrDefault", frameworkOperators, Id)
     End Function
 #End Region
 
 #Region "Query InvoiceHeader_All can be invoked from the client"
-    Public Function InvoiceHeaders_All(frameworkOperators As String) As IQueryable(Of ApplicationData.Implementation.InvoiceHeader)
-        Return Me.GetQuery(Of ApplicationData.Implementation.InvoiceHeader)("InvoiceHeaders_All", frameworkOperators)
+    Public Function InvoiceHeaders_All(frameworkOperators As String) As IQueryable(Of Global.ApplicationData.Implementation.InvoiceHeader)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.InvoiceHeader)("InvoiceHeaders_All", frameworkOperators)
     End Function
 #End Region
 
@@ -657,20 +657,20 @@ Public Class ApplicationDataDomainService
     ''' The query name string must stay equal to the method's client-visible name. Id may be Nothing
     ''' and is passed on unchanged.
     ''' </summary>
-    Public Function InvoiceDetails_Single(frameworkOperators As String, Id As Integer?) As IQueryable(Of ApplicationData.Implementation.InvoiceDetail)
-        Return Me.GetQuery(Of ApplicationData.Implementation.InvoiceDetail)("InvoiceDetails_Single", frameworkOperators, Id)
+    Public Function InvoiceDetails_Single(frameworkOperators As String, Id As Integer?) As IQueryable(Of Global.ApplicationData.Implementation.InvoiceDetail)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.InvoiceDetail)("InvoiceDetails_Single", frameworkOperators, Id)
     End Function
 #End Region
 
 #Region "Query InvoiceDetail_SingleOrDefault can be invoked from the client"
-    Public Function InvoiceDetails_SingleOrDefault(frameworkOperators As String, Id As Integer?) As IQueryable(Of ApplicationData.Implementation.InvoiceDetail)
-        Return Me.GetQuery(Of ApplicationData.Implementation.InvoiceDetail)("InvoiceDetails_SingleOrDefault", frameworkOperators, Id)
+    Public Function InvoiceDetails_SingleOrDefault(frameworkOperators As String, Id As Integer?) As IQueryable(Of Global.ApplicationData.Implementation.InvoiceDetail)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.InvoiceDetail)("InvoiceDetails_SingleOrDefault", frameworkOperators, Id)
     End Function
 #End Region
 
 #Region "Query InvoiceDetail_All can be invoked from the client"
-    Public Function InvoiceDetails_All(frameworkOperators As String) As IQueryable(Of ApplicationData.Implementation.InvoiceDetail)
-        Return Me.GetQuery(Of ApplicationData.Implementation.InvoiceDetail)("InvoiceDetails_All", frameworkOperators)
+    Public Function InvoiceDetails_All(frameworkOperators As String) As IQueryable(Of Global.ApplicationData.Implementation.InvoiceDetail)
+        Return Me.GetQuery(Of Global.ApplicationData.Implementation.InvoiceDetail)("InvoiceDetails_All", frameworkOperators)
     End Function
 #End Region
 
