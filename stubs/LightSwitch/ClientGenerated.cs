@@ -17,18 +17,7 @@ using Server = System.ServiceModel.DomainServices.Server;
 
 namespace Microsoft.LightSwitch.ClientGenerated.Implementation
 {
-    public abstract class DataServiceFactory : IDataServiceFactory
-    {
-        protected virtual IDataService CreateDataService(Type dataServiceType) =>
-            throw new NotSupportedException("No data service " + dataServiceType.Name + ".");
-
-        protected virtual IDataServiceImplementation CreateDataServiceImplementation<TDataService>(TDataService dataService) where TDataService : IDataService =>
-            throw new NotSupportedException("No data service implementation for " + typeof(TDataService).Name + ".");
-
-        IDataService IDataServiceFactory.CreateDataService(Type dataServiceType) => CreateDataService(dataServiceType);
-
-        IDataServiceImplementation IDataServiceFactory.CreateDataServiceImplementation<TDataService>(TDataService dataService) => CreateDataServiceImplementation(dataService);
-    }
+    public abstract class DataServiceFactory : DataServiceFactoryBase { }
 
     /// <summary>The client tier's data access: keeps loaded client entities in its entity container,
     /// one per key, and runs every query and submit through its domain client.</summary>

@@ -215,6 +215,20 @@ namespace Microsoft.LightSwitch.Runtime
         public TDataWorkspace CreateDataWorkspace() => new TDataWorkspace();
     }
 
+    /// <summary>The base of each tier's generated data service factory; a type it does not know is not supported.</summary>
+    public abstract class DataServiceFactoryBase : IDataServiceFactory
+    {
+        protected virtual IDataService CreateDataService(Type dataServiceType) =>
+            throw new NotSupportedException("No data service " + dataServiceType.Name + ".");
+
+        protected virtual IDataServiceImplementation CreateDataServiceImplementation<TDataService>(TDataService dataService) where TDataService : IDataService =>
+            throw new NotSupportedException("No data service implementation for " + typeof(TDataService).Name + ".");
+
+        IDataService IDataServiceFactory.CreateDataService(Type dataServiceType) => CreateDataService(dataServiceType);
+
+        IDataServiceImplementation IDataServiceFactory.CreateDataServiceImplementation<TDataService>(TDataService dataService) => CreateDataServiceImplementation(dataService);
+    }
+
     /// <summary>The server tier that the client's domain clients call.</summary>
     public static class ServiceHost
     {

@@ -14,18 +14,7 @@ using Microsoft.LightSwitch.Runtime;
 
 namespace Microsoft.LightSwitch.ServerGenerated.Implementation
 {
-    public abstract class DataServiceFactory : IDataServiceFactory
-    {
-        protected virtual IDataService CreateDataService(Type dataServiceType) =>
-            throw new NotSupportedException("No data service " + dataServiceType.Name + ".");
-
-        protected virtual IDataServiceImplementation CreateDataServiceImplementation<TDataService>(TDataService dataService) where TDataService : IDataService =>
-            throw new NotSupportedException("No data service implementation for " + typeof(TDataService).Name + ".");
-
-        IDataService IDataServiceFactory.CreateDataService(Type dataServiceType) => CreateDataService(dataServiceType);
-
-        IDataServiceImplementation IDataServiceFactory.CreateDataServiceImplementation<TDataService>(TDataService dataService) => CreateDataServiceImplementation(dataService);
-    }
+    public abstract class DataServiceFactory : DataServiceFactoryBase { }
 
     /// <summary>Runs a data service's queries and saves over an Entity Framework object context.</summary>
     public abstract class DataServiceImplementation<TContext> : IDataServiceImplementation where TContext : ObjectContext
