@@ -73,7 +73,7 @@ namespace System.ServiceModel.Web
 
 namespace System.ServiceModel.DomainServices.Client
 {
-    public enum EntityState { Detached, Unmodified, Modified, New, Deleted }
+    public enum EntityState { Detached, Unmodified, Modified, New }
 
     public enum EntityOperationType { None, Insert, Update, Delete }
 
@@ -83,10 +83,7 @@ namespace System.ServiceModel.DomainServices.Client
     public sealed class DomainServiceFault { }
 
     /// <summary>What a query operation returns to the client.</summary>
-    public sealed class QueryResult<T>
-    {
-        public IEnumerable<T> RootResults { get; set; }
-    }
+    public sealed class QueryResult<T> { }
 
     /// <summary>One entity of a submit: its operation, and for an update its original.</summary>
     public sealed class ChangeSetEntry
@@ -146,14 +143,9 @@ namespace System.ServiceModel.DomainServices.Client
     {
         private readonly List<Entity> entities = new List<Entity>();
 
-        internal EntitySet(EntityContainer container, Type entityType)
-        {
-            EntityContainer = container;
-            EntityType = entityType;
-        }
+        internal EntitySet(EntityContainer container) { EntityContainer = container; }
 
         public EntityContainer EntityContainer { get; }
-        public Type EntityType { get; }
 
         /// <summary>Adds a new entity, to be inserted by the next submit.</summary>
         public void Add(Entity entity) => Join(entity, EntityState.New);
@@ -165,13 +157,6 @@ namespace System.ServiceModel.DomainServices.Client
             if (present != null) return present;
             Join(entity, EntityState.Unmodified);
             return entity;
-        }
-
-        /// <summary>Marks a loaded entity for deletion; a new one is dropped.</summary>
-        public void Remove(Entity entity)
-        {
-            if (entity.EntityState == EntityState.New) Detach(entity);
-            else entity.AcceptChanges(EntityState.Deleted);
         }
 
         /// <summary>Takes a submitted entity as saved.</summary>
@@ -191,14 +176,14 @@ namespace System.ServiceModel.DomainServices.Client
             entity.AcceptChanges(state);
         }
 
-        internal IEnumerable<Entity> Entities => entities.Where(e => e.EntityState != EntityState.Deleted).ToList();
+        internal IEnumerable<Entity> Entities => entities.ToList();
 
         public IEnumerator GetEnumerator() => Entities.GetEnumerator();
     }
 
     public sealed class EntitySet<TEntity> : EntitySet, IEnumerable<TEntity> where TEntity : Entity
     {
-        internal EntitySet(EntityContainer container) : base(container, typeof(TEntity)) { }
+        internal EntitySet(EntityContainer container) : base(container) { }
 
         IEnumerator<TEntity> IEnumerable<TEntity>.GetEnumerator() => Entities.Cast<TEntity>().GetEnumerator();
     }
@@ -217,8 +202,6 @@ namespace System.ServiceModel.DomainServices.Client
         public EntitySet<TEntity> GetEntitySet<TEntity>() where TEntity : Entity => (EntitySet<TEntity>)sets[typeof(TEntity)];
 
         public EntitySet GetEntitySet(Type entityType) => sets[entityType];
-
-        public IEnumerable<EntitySet> EntitySets => sets.Values;
 
         internal IEnumerable<TEntity> Navigate<TEntity>() where TEntity : Entity
         {

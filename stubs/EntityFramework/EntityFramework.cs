@@ -78,11 +78,9 @@ namespace System.Data.Objects
         public ObjectContext(string connectionString, string defaultContainerName)
         {
             database = InMemoryDatabase.Open(connectionString);
-            DefaultContainerName = defaultContainerName;
             ObjectStateManager = new ObjectStateManager(this);
         }
 
-        public string DefaultContainerName { get; }
         public ObjectStateManager ObjectStateManager { get; }
 
         protected ObjectSet<TEntity> CreateObjectSet<TEntity>(string entitySetName) where TEntity : class

@@ -87,7 +87,7 @@ namespace Microsoft.LightSwitch.Framework.Base
     {
         protected DataWorkspace()
         {
-            Details = new TDetails { DataWorkspace = (TDataWorkspace)this };
+            Details = new TDetails();
         }
 
         public TDetails Details { get; }
@@ -126,7 +126,6 @@ namespace Microsoft.LightSwitch.Details.Framework.Base
         }
 
         public TDataService DataService { get; internal set; }
-        public string Name => typeof(TDataService).Name;
         public IDataWorkspace DataWorkspace { get; private set; }
         public IDataServiceImplementation Implementation { get; private set; }
 
@@ -208,8 +207,6 @@ namespace Microsoft.LightSwitch.Details.Framework.Base
         where TDetails : DataWorkspaceDetails<TDataWorkspace, TDetails>, new()
     {
         private readonly Dictionary<object, object> dataServices = new Dictionary<object, object>();
-
-        public TDataWorkspace DataWorkspace { get; internal set; }
 
         internal object GetItem(object entry, Func<object> create)
         {

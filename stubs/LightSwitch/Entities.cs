@@ -280,7 +280,6 @@ namespace Microsoft.LightSwitch.Details.Framework
 
         public sealed class Entry : EntityPropertyEntry<TEntity, TDetails>
         {
-            private readonly Func<TEntity, bool> computeIsReadOnly;
             private readonly Action<TEntity, EntityValidationResultsBuilder> validate;
             internal readonly Func<TDetails, TValue> GetImplementationValue;
             internal readonly Action<TDetails, TValue> SetImplementationValue;
@@ -289,7 +288,6 @@ namespace Microsoft.LightSwitch.Details.Framework
             public Entry(string name, DetailsStub<TDetails, Data> stub, Func<TEntity, bool> computeIsReadOnly, Action<TEntity, EntityValidationResultsBuilder> validate,
                 Func<TDetails, TValue> getImplementationValue, Action<TDetails, TValue> setImplementationValue, Action<TEntity> onValueChanged) : base(name)
             {
-                this.computeIsReadOnly = computeIsReadOnly;
                 this.validate = validate;
                 GetImplementationValue = getImplementationValue;
                 SetImplementationValue = setImplementationValue;
@@ -332,21 +330,17 @@ namespace Microsoft.LightSwitch.Details.Framework
 
         public sealed class Entry : EntityPropertyEntry<TEntity, TDetails>
         {
-            private readonly Func<TEntity, bool> computeIsReadOnly;
             private readonly Action<TEntity, EntityValidationResultsBuilder> validate;
             internal readonly Func<TDetails, TValue> GetImplementationValue;
             internal readonly Action<TDetails, TValue> SetImplementationValue;
-            private readonly Action<TDetails> refresh;
             internal readonly Action<TEntity> OnValueChanged;
 
             public Entry(string name, DetailsStub<TDetails, Data> stub, Func<TEntity, bool> computeIsReadOnly, Action<TEntity, EntityValidationResultsBuilder> validate,
                 Func<TDetails, TValue> getImplementationValue, Action<TDetails, TValue> setImplementationValue, Action<TDetails> refresh, Action<TEntity> onValueChanged) : base(name)
             {
-                this.computeIsReadOnly = computeIsReadOnly;
                 this.validate = validate;
                 GetImplementationValue = getImplementationValue;
                 SetImplementationValue = setImplementationValue;
-                this.refresh = refresh;
                 OnValueChanged = onValueChanged;
             }
 

@@ -24,7 +24,6 @@ namespace Microsoft.LightSwitch
 
     public interface IDataServiceDetails
     {
-        string Name { get; }
         IDataWorkspace DataWorkspace { get; }
         IDataServiceImplementation Implementation { get; }
     }
