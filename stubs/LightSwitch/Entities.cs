@@ -88,13 +88,11 @@ namespace Microsoft.LightSwitch.Details.Framework.Base
         {
             internal readonly Func<EntitySet<TEntity>, TEntity> CreateNew;
             internal readonly Action<TEntity> Created;
-            internal readonly Func<TEntity, bool> AllowSaveWithErrors;
 
             public Entry(Func<EntitySet<TEntity>, TEntity> createNew, Action<TEntity> created, Func<TEntity, bool> allowSaveWithErrors)
             {
                 CreateNew = createNew;
                 Created = created;
-                AllowSaveWithErrors = allowSaveWithErrors;
                 TypeEntry = this;
             }
         }
@@ -260,7 +258,6 @@ namespace Microsoft.LightSwitch.Details.Framework.Base
     public static class BusinessDetails<TEntity, TDetails>
     {
         public static DateTime ClearDateTimeKind(DateTime value) => DateTime.SpecifyKind(value, DateTimeKind.Unspecified);
-        public static DateTime? ClearDateTimeKind(DateTime? value) => value.HasValue ? ClearDateTimeKind(value.Value) : (DateTime?)null;
         public static DateTime TruncateDate(DateTime value) => ClearDateTimeKind(value.Date);
         public static DateTime? TruncateDate(DateTime? value) => value.HasValue ? TruncateDate(value.Value) : (DateTime?)null;
     }
