@@ -34,17 +34,18 @@ namespace Microsoft.LightSwitch.Framework
     public sealed class EntitySet<T> : IEnumerable<T> where T : class, IEntityObject
     {
         private readonly Func<IEntityImplementation, T> entityFor;
+        private readonly Func<T> addNew;
 
         internal EntitySet(IDataService dataService, string name)
         {
             Details = new EntitySetDetails(dataService, name);
             var details = typeof(EntityDetails<,>).MakeGenericType(typeof(T), typeof(T).BaseType.GetGenericArguments()[1]);
             var flags = System.Reflection.BindingFlags.Static | System.Reflection.BindingFlags.NonPublic;
-            entityFor = i => (T)details.GetMethod("EntityFor", flags).Invoke(null, new object[] { this, i });
-            addNew = () => (T)details.GetMethod("AddNew", flags).Invoke(null, new object[] { this });
+            var entityForMethod = details.GetMethod("EntityFor", flags);
+            var addNewMethod = details.GetMethod("AddNew", flags);
+            entityFor = i => (T)entityForMethod.Invoke(null, new object[] { this, i });
+            addNew = () => (T)addNewMethod.Invoke(null, new object[] { this });
         }
-
-        private readonly Func<T> addNew;
 
         public EntitySetDetails Details { get; }
 
