@@ -210,7 +210,8 @@ namespace System.ServiceModel.DomainServices.Client
         }
     }
 
-    /// <summary>A reference resolved inside the parent's entity container.</summary>
+    /// <summary>A reference resolved inside the parent's entity container: a new entity is reached only
+    /// through the reference assigned to it, and a detached (deleted) one through none.</summary>
     public sealed class EntityRef<TEntity> where TEntity : Entity
     {
         private readonly Entity parent;
@@ -227,14 +228,15 @@ namespace System.ServiceModel.DomainServices.Client
         {
             get
             {
-                if (assigned != null && (assigned.EntityState == EntityState.New || filter(assigned))) return assigned;
-                return parent.EntitySet?.EntityContainer.Navigate<TEntity>().FirstOrDefault(filter);
+                if (assigned?.EntitySet != null && (assigned.EntityState == EntityState.New || filter(assigned))) return assigned;
+                return parent.EntitySet?.EntityContainer.Navigate<TEntity>().FirstOrDefault(e => e.EntityState != EntityState.New && filter(e));
             }
             set { assigned = value; }
         }
     }
 
-    /// <summary>The entities of the parent's container that the filter takes.</summary>
+    /// <summary>The entities of the parent's container that the filter takes; a new parent's are those whose
+    /// reference is assigned to it.</summary>
     public sealed class EntityCollection<TEntity> : IEnumerable<TEntity> where TEntity : Entity
     {
         private readonly Entity parent;
@@ -247,7 +249,10 @@ namespace System.ServiceModel.DomainServices.Client
         }
 
         public IEnumerator<TEntity> GetEnumerator() =>
-            (parent.EntitySet == null ? Enumerable.Empty<TEntity>() : parent.EntitySet.EntityContainer.Navigate<TEntity>().Where(filter).ToList()).GetEnumerator();
+            (parent.EntitySet == null ? Enumerable.Empty<TEntity>() : parent.EntitySet.EntityContainer.Navigate<TEntity>().Where(e => filter(e) && (parent.EntityState != EntityState.New || Refers(e))).ToList()).GetEnumerator();
+
+        private bool Refers(TEntity entity) =>
+            entity.GetType().GetProperties().Any(p => p.PropertyType == parent.GetType() && ReferenceEquals(p.GetValue(entity), parent));
 
         IEnumerator IEnumerable.GetEnumerator() => GetEnumerator();
     }

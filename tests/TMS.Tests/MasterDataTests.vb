@@ -60,6 +60,35 @@ Public Class MasterDataTests
     End Sub
 
     <Fact>
+    Public Sub EntitiesAreLinkedOnlyWhereTheUserLinkedThem()
+        Dim data = NewWorkspace().ApplicationData
+        Dim loose = data.PaymentDetails.AddNew()
+        loose.Amount = 5000
+        data.SaveChanges()
+        Dim orders As New List(Of OrderHeader)
+        For Each amount In {100D, 250D}
+            orders.Add(data.OrderHeaders.AddNew())
+            Dim payment = data.PaymentDetails.AddNew()
+            payment.Amount = amount
+            payment.OrderHeader = orders.Last()
+        Next
+        Dim owner = data.TruckOwners.AddNew()
+        Dim state = data.StateLists.AddNew()
+        Assert.Equal({100D, 250D}, orders.Select(Function(o) o.PaidAmount))
+        Assert.Empty(state.TruckOwners)
+        data.SaveChanges()
+        Assert.Null(owner.StateList)
+        Assert.Null(NewWorkspace().ApplicationData.PaymentDetails_Single(loose.Id).OrderHeader)
+
+        Dim city = data.CityLists.AddNew()
+        city.StateList = state
+        data.SaveChanges()
+        state.Details.Delete()
+        data.SaveChanges()
+        Assert.Null(city.StateList)
+    End Sub
+
+    <Fact>
     Public Sub LookupOfAnUnknownIdFailsOrGivesNothing()
         Dim data = NewWorkspace().ApplicationData
         Assert.Null(data.CityLists_SingleOrDefault(Integer.MaxValue))
