@@ -252,11 +252,14 @@ namespace System.Data.Objects
         internal IQueryable Materialize() => Context.Entities(typeof(T), EntitySetName).Cast<T>().ToList().AsQueryable();
     }
 
-    /// <summary>Puts the saved rows in place of each set reference, and makes each condition false
-    /// where it meets a missing related entity.</summary>
+    /// <summary>Puts the saved rows in place of each set reference, compares text without regard to
+    /// case, as the database's collation does, and makes each condition false where it meets a
+    /// missing related entity.</summary>
     internal sealed class InMemoryRewriter : ExpressionVisitor
     {
         private static readonly MethodInfo Guard = typeof(InMemoryRewriter).GetMethod(nameof(NullIsFalse), BindingFlags.NonPublic | BindingFlags.Static);
+        private static readonly MethodInfo CompareTo = typeof(string).GetMethod(nameof(string.CompareTo), new[] { typeof(string) });
+        private static readonly MethodInfo IgnoringCase = typeof(InMemoryRewriter).GetMethod(nameof(CompareIgnoringCase), BindingFlags.NonPublic | BindingFlags.Static);
 
         protected override Expression VisitConstant(ConstantExpression node)
         {
@@ -271,6 +274,13 @@ namespace System.Data.Objects
             if (body.Type == typeof(bool)) body = Expression.Call(Guard, Expression.Lambda<Func<bool>>(body));
             return Expression.Lambda<TDelegate>(body, node.Parameters);
         }
+
+        protected override Expression VisitMethodCall(MethodCallExpression node) =>
+            node.Method == CompareTo ? Expression.Call(IgnoringCase, Visit(node.Object), Visit(node.Arguments[0])) : base.VisitMethodCall(node);
+
+        /// <summary>A missing text fails as its own CompareTo would, so it still matches nothing.</summary>
+        private static int CompareIgnoringCase(string text, string other) =>
+            text == null ? throw new NullReferenceException() : string.Compare(text, other, StringComparison.CurrentCultureIgnoreCase);
 
         private static bool NullIsFalse(Func<bool> condition)
         {

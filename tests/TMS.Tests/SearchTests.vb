@@ -28,6 +28,17 @@ Public Class SearchTests
     End Sub
 
     <Fact>
+    Public Sub SearchesCompareTextWithoutRegardToCase()
+        Dim data = NewWorkspace().ApplicationData
+        Dim places As New MasterDataTests.Places(data, Unique("Case"))
+        data.SaveChanges()
+        data = NewWorkspace().ApplicationData
+
+        Assert.Equal({places.Owner.Id}, Ids(data.SearchTruckOwner(places.Owner.FirstName.ToUpper(), places.Owner.LastName.ToLower()), Function(t) t.Id))
+        Assert.Equal({places.Carrier.Id}, Ids(data.AllCarrier(places.Carrier.RegistrationNumber.ToLower()), Function(c) c.Id))
+    End Sub
+
+    <Fact>
     Public Sub SearchOrderFiltersByDateRangeOnlyWhenBothDatesAreGiven()
         Dim data = NewWorkspace().ApplicationData
         Dim places As New MasterDataTests.Places(data, Unique("o"))
