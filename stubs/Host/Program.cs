@@ -79,9 +79,14 @@ namespace TMS.Host
             }
             catch (Exception e)
             {
-                while (e is TargetInvocationException && e.InnerException != null) e = e.InnerException;
-                output.WriteLine("error: " + (e is IndexOutOfRangeException ? "missing argument" : e.Message));
+                output.WriteLine(Error(e));
             }
+        }
+
+        private static string Error(Exception e)
+        {
+            while (e is TargetInvocationException && e.InnerException != null) e = e.InnerException;
+            return "error: " + (e is IndexOutOfRangeException ? "missing argument" : e.Message);
         }
 
         private object Current => current ?? throw new InvalidOperationException("no current entity; use new or open");
@@ -158,15 +163,22 @@ namespace TMS.Host
         private void Show()
         {
             foreach (var property in Properties(Current))
-                output.WriteLine("  " + property.Name + " = " + Format(property.GetValue(Current)));
+                output.WriteLine("  " + property.Name + " = " + Read(property, Current));
         }
 
         private static PropertyInfo[] Properties(object entity) =>
             entity.GetType().GetProperties(BindingFlags.Instance | BindingFlags.Public | BindingFlags.DeclaredOnly).Where(p => !p.Name.EndsWith("Query", StringComparison.Ordinal)).ToArray();
 
         private static string Describe(object entity) =>
-            entity.GetType().Name + " " + string.Join(", ", Properties(entity).Where(p => !(p.GetValue(entity) is IEnumerable) || p.PropertyType == typeof(string))
-                .Select(p => p.Name + "=" + Format(p.GetValue(entity))));
+            entity.GetType().Name + " " + string.Join(", ", Properties(entity).Where(p => !typeof(IEnumerable).IsAssignableFrom(p.PropertyType) || p.PropertyType == typeof(string))
+                .Select(p => p.Name + "=" + Read(p, entity)));
+
+        /// <summary>A property's value, or the error that reading it gives in its place, as a screen shows it on that field alone.</summary>
+        private static string Read(PropertyInfo property, object entity)
+        {
+            try { return Format(property.GetValue(entity)); }
+            catch (Exception e) { return Error(e); }
+        }
 
         private static string Format(object value) => value switch
         {

@@ -30,12 +30,16 @@ Public Class ShellTests
 
     <Fact>
     Public Sub FailingCommandsReportAndTheShellReadsOn()
-        Dim text = Run("open StateLists 999999", "set State x", "query SearchOrder 1", "frobnicate", "help")
+        Dim company = Unique("Zuari")
+        Dim text = Run("open StateLists 999999", "set State x", "query SearchOrder 1", "frobnicate", "help",
+                       "new Sources", "set SourceCompany " & company, "save", "query SearchSource " & company & " null null")
         Assert.Contains("error: no StateList 999999", text)
         Assert.Contains("error: no current entity; use new or open", text)
         Assert.Contains("error: SearchOrder takes 7 arguments", text)
         Assert.Contains("error: unknown command frobnicate", text)
         Assert.Contains("commands: help", text)
+        Assert.Matches("SourceDetail = error: .+\r?\n  CityList = null", text)
+        Assert.Matches("SourceCompany=" & company & ", .*SourceDetail=error: [^,]+, CityList=null, StateList=null\r?\n1 found", text)
     End Sub
 
 End Class
