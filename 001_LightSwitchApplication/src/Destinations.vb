@@ -5,7 +5,7 @@ Partial Public Class Destination
     ''' </summary>
     Private Sub DestinationDetail_Compute(ByRef result As String)
         ' Set result to the desired field value
-        result = Me.DestinationCompany + " " + Me.CityLists.City
+        result = Me.DestinationCompany + " " + Me.CityLists?.City
     End Sub
 
     ''' <summary>

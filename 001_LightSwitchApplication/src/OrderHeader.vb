@@ -8,7 +8,7 @@ Partial Public NotInheritable Class OrderHeader
 #Region "Extensibility Method Definitions"
 
     Private Sub OrderHeader_Created()
-        OrderNumber = CStr(DateTime.Today.Year) & CStr(DateTime.Today.Month) & CStr(DateTime.Today.Day) & CStr(Id)
+        OrderNumber = DateTime.Now.ToString("yyyyMMddHHmmssfffffff")
         OrderDate = DateTime.Today
         OrderStatus = "Created"
         LoadDate = DateTime.Today.AddDays(1)

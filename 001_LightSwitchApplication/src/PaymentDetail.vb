@@ -116,14 +116,13 @@ Public NotInheritable Class PaymentDetail
     ''' <summary>
     ''' Advance copies the linked order's PaidAmount, not this payment's Amount. For an order with
     ''' PaidAmount 500 and this payment's Amount 200, Advance is 500, and every payment on that
-    ''' order shows the same figure. OrderHeader must be set before Advance is read, because the
-    ''' member access on a Nothing order raises NullReferenceException.
+    ''' order shows the same figure. With no OrderHeader linked, Advance is 0.
     ''' </summary>
     <EditorBrowsable(EditorBrowsableState.Advanced)> _
     Private Sub Advance_Compute(ByRef result As Decimal)
         ' Set result to the desired field value
 
-        result = Me.OrderHeader.PaidAmount
+        If Me.OrderHeader IsNot Nothing Then result = Me.OrderHeader.PaidAmount
 
     End Sub
 

@@ -213,10 +213,10 @@ Public NotInheritable Class Source
     <EditorBrowsable(EditorBrowsableState.Advanced)> _
     Private Sub SourceDetail_Compute(ByRef result As String)
         ' Builds the display label as the company name, one space, then the city name, for
-        ' example "Hill Traders" and "Leeds" give "Hill Traders Leeds". A CityList must be
-        ' linked before this runs, because .City is read from it directly. A company that is
-        ' Nothing counts as an empty string under &, so the label then starts with the space.
-        result = SourceCompany & " " & Me.CityList.City
+        ' example "Hill Traders" and "Leeds" give "Hill Traders Leeds". With no CityList linked the
+        ' label ends with the space. A company that is Nothing counts as an empty string
+        ' under &, so the label then starts with the space.
+        result = SourceCompany & " " & Me.CityList?.City
     End Sub
 
     ''' <summary>

@@ -105,6 +105,10 @@ Public Class MasterDataTests
         Assert.Equal("d-last d-first", places.Owner.OwnerName)
         places.Owner.LastName = Nothing
         Assert.Equal(" d-first", places.Owner.OwnerName)
+        places.Source.CityList = Nothing
+        places.Destination.CityLists = Nothing
+        Assert.Equal("d-src ", places.Source.SourceDetail)
+        Assert.Equal("d-dst ", places.Destination.DestinationDetail)
     End Sub
 
     <Fact>

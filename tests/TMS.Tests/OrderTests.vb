@@ -11,6 +11,8 @@ Public Class OrderTests
         Assert.Equal(0.1D, order.TDSPercent)
         Assert.Equal(0.06D, order.CommissionPercent)
         Assert.Equal("Destination", order.PaidBy)
+        Assert.StartsWith(Date.Today.ToString("yyyyMMdd"), order.OrderNumber)
+        Assert.NotEqual(order.OrderNumber, NewWorkspace().ApplicationData.OrderHeaders.AddNew().OrderNumber)
     End Sub
 
     <Fact>
@@ -43,6 +45,7 @@ Public Class OrderTests
         Assert.Equal(500D, saved.PaidAmount)
         Assert.All(saved.PaymentDetails, Sub(p) Assert.Equal(500D, p.Advance))
         Assert.Equal(2, saved.PaymentDetails.Count())
+        Assert.Equal(0D, NewWorkspace().ApplicationData.PaymentDetails.AddNew().Advance)
     End Sub
 
 End Class

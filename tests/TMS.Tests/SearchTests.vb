@@ -39,7 +39,7 @@ Public Class SearchTests
     End Sub
 
     <Fact>
-    Public Sub SearchOrderFiltersByDateRangeOnlyWhenBothDatesAreGiven()
+    Public Sub SearchOrderFiltersByEachDateThatIsGiven()
         Dim data = NewWorkspace().ApplicationData
         Dim places As New MasterDataTests.Places(data, Unique("o"))
         Dim march = data.OrderHeaders.AddNew()
@@ -52,7 +52,8 @@ Public Class SearchTests
         Dim company = places.Source.SourceCompany
 
         Assert.Equal({march.Id}, Ids(data.SearchOrder(#3/1/2001#, #3/31/2001#, company, Nothing, Nothing, Nothing, Nothing), Function(o) o.Id))
-        Assert.Equal({march.Id, april.Id}, Ids(data.SearchOrder(#3/1/2001#, Nothing, company, Nothing, Nothing, Nothing, Nothing), Function(o) o.Id))
+        Assert.Equal({april.Id}, Ids(data.SearchOrder(#4/1/2001#, Nothing, company, Nothing, Nothing, Nothing, Nothing), Function(o) o.Id))
+        Assert.Equal({march.Id}, Ids(data.SearchOrder(Nothing, #3/31/2001#, company, Nothing, Nothing, Nothing, Nothing), Function(o) o.Id))
         Assert.Equal({march.Id}, Ids(data.SearchOrder(Nothing, Nothing, Nothing, Nothing, places.Carrier.RegistrationNumber.ToUpper(), places.Owner.FirstName, places.Owner.LastName), Function(o) o.Id))
         Assert.Empty(data.SearchOrder(Nothing, Nothing, Nothing, places.Destination.DestinationCompany, Nothing, Nothing, Nothing))
     End Sub

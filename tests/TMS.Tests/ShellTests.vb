@@ -38,8 +38,8 @@ Public Class ShellTests
         Assert.Contains("error: SearchOrder takes 7 arguments", text)
         Assert.Contains("error: unknown command frobnicate", text)
         Assert.Contains("commands: help", text)
-        Assert.Matches("SourceDetail = error: .+\r?\n  CityList = null", text)
-        Assert.Matches("SourceCompany=" & company & ", .*SourceDetail=error: [^,]+, CityList=null, StateList=null\r?\n1 found", text)
+        Assert.Matches("SourceDetail = " & company & " \r?\n  CityList = null", text)
+        Assert.Matches("SourceCompany=" & company & ", .*SourceDetail=" & company & " , CityList=null, StateList=null\r?\n1 found", text)
     End Sub
 
 End Class

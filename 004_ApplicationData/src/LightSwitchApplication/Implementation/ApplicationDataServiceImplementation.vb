@@ -230,16 +230,15 @@ Namespace LightSwitchApplication.Implementation
         End Function
         
         ''' <summary>
-        ''' The date range is applied only when both OrderDateFrom and OrderDateTo have a value. If
-        ''' either one is Nothing, every order passes the date test, so a From date alone does not
-        ''' narrow the result. When both are given, both ends are inclusive. If OrderDate carries a
-        ''' time of day, a To value at midnight leaves out later orders on that day.
+        ''' Each of OrderDateFrom and OrderDateTo bounds the date range when it has a value, so a
+        ''' From date alone keeps the orders on or after it; a Nothing date skips its bound. Both
+        ''' ends are inclusive. If OrderDate carries a time of day, a To value at midnight leaves
+        ''' out later orders on that day.
         ''' </summary>
         Public Function SearchOrder(ByVal OrderDateFrom As Nullable(Of Date), ByVal OrderDateTo As Nullable(Of Date), ByVal SourceCompany As String, ByVal DestinationCompany As String, ByVal RegistrationNumber As String, ByVal FirstName As String, ByVal LastName As String) As IQueryable(Of Global.ApplicationData.Implementation.OrderHeader)
             Return Me.GetQuery(Of Global.ApplicationData.Implementation.OrderHeader)("OrderHeaders_All").Where(Function(o) _
-                        (Not OrderDateTo.HasValue OrElse (Not OrderDateFrom.HasValue OrElse _
-                            ((OrderDateFrom.HasValue AndAlso (o.OrderDate >= OrderDateFrom)) AndAlso _
-                             (OrderDateTo.HasValue AndAlso (o.OrderDate <= OrderDateTo))))) AndAlso _
+                        (Not OrderDateFrom.HasValue OrElse (o.OrderDate >= OrderDateFrom)) AndAlso _
+                        (Not OrderDateTo.HasValue OrElse (o.OrderDate <= OrderDateTo)) AndAlso _
                         ((SourceCompany Is Nothing) OrElse (o.Source.SourceCompany.CompareTo(SourceCompany) = 0)) AndAlso _
                         ((DestinationCompany Is Nothing) OrElse (o.Destination.DestinationCompany.CompareTo(DestinationCompany) = 0)) AndAlso _
                         ((RegistrationNumber Is Nothing) OrElse (o.Carrier.RegistrationNumber.CompareTo(RegistrationNumber) = 0)) AndAlso _
