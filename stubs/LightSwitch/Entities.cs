@@ -179,7 +179,7 @@ namespace Microsoft.LightSwitch.Details.Framework.Base
             where TTargetDetails : EntityDetails<T, TTargetDetails>, new()
         {
             var set = SetOf<T>();
-            return entry.GetEntityCollection((TDetails)(object)this).Cast<IEntityImplementation>()
+            return entry.GetEntityCollection((TDetails)this).Cast<IEntityImplementation>()
                 .Select(i => EntityDetails<T, TTargetDetails>.EntityFor(set, i)).Where(e => e.Details.EntityState != EntityState.Deleted).ToList();
         }
 
