@@ -175,8 +175,7 @@ namespace System.Data.Objects
         {
             foreach (var e in added)
             {
-                var info = EntityTypeInfo.Of(e.GetType());
-                info.Key.SetValue(e, database.NextKey(SetNameOf(e.GetType())));
+                EntityTypeInfo.Of(e.GetType()).Key.SetValue(e, database.NextKey(SetNameOf(e.GetType())));
             }
             foreach (var e in added.Concat(tracked.Values).ToList()) e.RelationshipManager.SyncForeignKeys();
             var count = 0;

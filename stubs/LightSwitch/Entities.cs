@@ -111,8 +111,7 @@ namespace Microsoft.LightSwitch.Details.Framework.Base
 
         public static void Initialize(TEntity entity)
         {
-            var details = new TDetails { Entity = entity, EntitySet = entity.InitialEntitySet };
-            entity.Details = details;
+            entity.Details = new TDetails { Entity = entity, EntitySet = entity.InitialEntitySet };
         }
 
         internal void Attach(IEntityImplementation implementation, EntityState state)
