@@ -110,7 +110,7 @@ Public Class CityList
      Global.System.Xml.Serialization.SoapIgnoreAttribute()>  _
     Public Property StateList() As ApplicationData.Implementation.StateList
         Get
-            Return CType(CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of ApplicationData.Implementation.StateList)("ApplicationData.CityList_StateList", "StateList").Value, ApplicationData.Implementation.StateList)
+            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of ApplicationData.Implementation.StateList)("ApplicationData.CityList_StateList", "StateList").Value
         End Get
         Set(ByVal value As ApplicationData.Implementation.StateList)
             CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of ApplicationData.Implementation.StateList)("ApplicationData.CityList_StateList", "StateList").Value = value
@@ -210,7 +210,7 @@ Public Class CityList
     ''' </summary>
     Private Property LightSwitchApplication_CityList_DetailsClass_IImplementation_StateListImpl() As Global.Microsoft.LightSwitch.Internal.IEntityImplementation Implements LightSwitchApplication.CityList.DetailsClass.IImplementation.StateList
         Get
-            Return CType(Me.StateList, Global.Microsoft.LightSwitch.Internal.IEntityImplementation)
+            Return Me.StateList
         End Get
         Set(ByVal value As Global.Microsoft.LightSwitch.Internal.IEntityImplementation)
             Me.StateList = CType(value, ApplicationData.Implementation.StateList)

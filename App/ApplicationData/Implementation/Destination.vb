@@ -240,7 +240,7 @@ Public Class Destination
      Global.System.Xml.Serialization.SoapIgnoreAttribute()>  _
     Public Property CityLists() As ApplicationData.Implementation.CityList
         Get
-            Return CType(CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of ApplicationData.Implementation.CityList)("ApplicationData.Destination_CityList", "CityList").Value, ApplicationData.Implementation.CityList)
+            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of ApplicationData.Implementation.CityList)("ApplicationData.Destination_CityList", "CityList").Value
         End Get
         Set(ByVal value As ApplicationData.Implementation.CityList)
             CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of ApplicationData.Implementation.CityList)("ApplicationData.Destination_CityList", "CityList").Value = value
@@ -274,7 +274,7 @@ Public Class Destination
      Global.System.Xml.Serialization.SoapIgnoreAttribute()>  _
     Public Property StateList() As ApplicationData.Implementation.StateList
         Get
-            Return CType(CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of ApplicationData.Implementation.StateList)("ApplicationData.Destination_StateList", "StateList").Value, ApplicationData.Implementation.StateList)
+            Return CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of ApplicationData.Implementation.StateList)("ApplicationData.Destination_StateList", "StateList").Value
         End Get
         Set(ByVal value As ApplicationData.Implementation.StateList)
             CType(Me, Global.System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of ApplicationData.Implementation.StateList)("ApplicationData.Destination_StateList", "StateList").Value = value
@@ -406,7 +406,7 @@ Public Class Destination
     ''' </summary>
     Private Property LightSwitchApplication_Destination_DetailsClass_IImplementation_CityListsImpl() As Global.Microsoft.LightSwitch.Internal.IEntityImplementation Implements LightSwitchApplication.Destination.DetailsClass.IImplementation.CityLists
         Get
-            Return CType(CityLists, Global.Microsoft.LightSwitch.Internal.IEntityImplementation)
+            Return CityLists
         End Get
         Set(ByVal value As Global.Microsoft.LightSwitch.Internal.IEntityImplementation)
             Me.CityLists = CType(value, ApplicationData.Implementation.CityList)
@@ -431,7 +431,7 @@ Public Class Destination
     ''' </summary>
     Private Property LightSwitchApplication_Destination_DetailsClass_IImplementation_StateListImpl() As Global.Microsoft.LightSwitch.Internal.IEntityImplementation Implements LightSwitchApplication.Destination.DetailsClass.IImplementation.StateList
         Get
-            Return CType(Me.StateList, Global.Microsoft.LightSwitch.Internal.IEntityImplementation)
+            Return Me.StateList
         End Get
         Set(ByVal value As Global.Microsoft.LightSwitch.Internal.IEntityImplementation)
             Me.StateList = CType(value, ApplicationData.Implementation.StateList)

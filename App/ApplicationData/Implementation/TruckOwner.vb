@@ -273,7 +273,7 @@ Namespace ApplicationData.Implementation
                 ' The association name and role given here must match the model and the Reference
                 ' property below. A different string would point to another relationship or fail
                 ' at run time.
-                Return CType(CType(Me,System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of CityList)("ApplicationData.TruckOwner_CityList", "CityList").Value,CityList)
+                Return CType(Me,System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of CityList)("ApplicationData.TruckOwner_CityList", "CityList").Value
             End Get
             Set
                 CType(Me,System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of CityList)("ApplicationData.TruckOwner_CityList", "CityList").Value = value
@@ -310,7 +310,7 @@ Namespace ApplicationData.Implementation
             Get
                 ' DataMember without XmlIgnore removed: navigation properties go into WCF data
                 ' contracts but are skipped by the XML and SOAP serializers.
-                Return CType(CType(Me,System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of StateList)("ApplicationData.TruckOwner_StateList", "StateList").Value,StateList)
+                Return CType(Me,System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of StateList)("ApplicationData.TruckOwner_StateList", "StateList").Value
             End Get
             Set
                 CType(Me,System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of StateList)("ApplicationData.TruckOwner_StateList", "StateList").Value = value
