@@ -308,8 +308,8 @@ Namespace ApplicationData.Implementation
          System.Xml.Serialization.SoapIgnoreAttribute()>  _
         Public Property StateList() As StateList
             Get
-                ' DataMember without XmlIgnore removed: navigation properties go into WCF data
-                ' contracts but are skipped by the XML and SOAP serializers.
+                ' Navigation properties go into WCF data contracts but are skipped by the XML and
+                ' SOAP serializers.
                 Return CType(Me,System.Data.Objects.DataClasses.IEntityWithRelationships).RelationshipManager.GetRelatedReference(Of StateList)("ApplicationData.TruckOwner_StateList", "StateList").Value
             End Get
             Set

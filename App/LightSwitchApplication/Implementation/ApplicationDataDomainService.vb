@@ -622,8 +622,8 @@ Public Class ApplicationDataDomainService
 
 #Region "Query StateByCity can be invoked from the client"
     ''' <summary>
-    ''' Id is passed as given, including Nothing. The returned type is StateList, while the Id is
-    ''' matched against a city by the named query.
+    ''' Id is passed as given, including Nothing. The named query matches it against the state's
+    ''' own Id, not against a city.
     ''' </summary>
     Public Function StateByCity(frameworkOperators As String, Id As Integer?) As IQueryable(Of Global.ApplicationData.Implementation.StateList)
         Return Me.GetQuery(Of Global.ApplicationData.Implementation.StateList)("StateByCity", frameworkOperators, Id)
