@@ -473,7 +473,7 @@ namespace LightSwitchApplication.Implementation
 			}
 		}
 
-		public ApplicationData(IDataService dataService) : base(dataService, (DomainClient)Microsoft.LightSwitch.ClientGenerated.Implementation.DomainContext.CreateWcfDomainClient<ApplicationData.IApplicationDataContract>(new Uri("LightSwitchApplication-Implementation-ApplicationDataDomainService.svc", UriKind.Relative)))
+		public ApplicationData(IDataService dataService) : base(dataService, Microsoft.LightSwitch.ClientGenerated.Implementation.DomainContext.CreateWcfDomainClient<ApplicationData.IApplicationDataContract>(new Uri("LightSwitchApplication-Implementation-ApplicationDataDomainService.svc", UriKind.Relative)))
 		{
 		}
 

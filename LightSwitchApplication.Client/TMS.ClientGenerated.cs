@@ -17,7 +17,7 @@ namespace LightSwitchApplication.Implementation {
         }
         
         protected override Microsoft.LightSwitch.Internal.IDataServiceImplementation CreateDataServiceImplementation<TDataService>(TDataService dataService) {
-            if (typeof(TDataService).Equals(typeof(LightSwitchApplication.ApplicationData))) return new ApplicationData(((Microsoft.LightSwitch.IDataService)(((object)(dataService)))));
+            if (typeof(TDataService).Equals(typeof(LightSwitchApplication.ApplicationData))) return new ApplicationData(dataService);
             else return base.CreateDataServiceImplementation<TDataService>(dataService);
         }
     }
