@@ -33,30 +33,18 @@ namespace LightSwitchApplication.Implementation {
         }
         
         System.Type Microsoft.LightSwitch.Internal.ITypeMappingProvider.GetImplementationType(System.Type definitionType) {
-            bool temp0 = typeof(LightSwitchApplication.Source).Equals(definitionType);
-            if (temp0) return typeof(Source);
-            temp0 = typeof(LightSwitchApplication.Destination).Equals(definitionType);
-            if (temp0) return typeof(Destination);
-            temp0 = typeof(LightSwitchApplication.CityList).Equals(definitionType);
-            if (temp0) return typeof(CityList);
-            temp0 = typeof(LightSwitchApplication.StateList).Equals(definitionType);
-            if (temp0) return typeof(StateList);
-            temp0 = typeof(LightSwitchApplication.TruckOwner).Equals(definitionType);
-            if (temp0) return typeof(TruckOwner);
-            temp0 = typeof(LightSwitchApplication.Carrier).Equals(definitionType);
-            if (temp0) return typeof(Carrier);
-            temp0 = typeof(LightSwitchApplication.Driver).Equals(definitionType);
-            if (temp0) return typeof(Driver);
-            temp0 = typeof(LightSwitchApplication.Product).Equals(definitionType);
-            if (temp0) return typeof(Product);
-            temp0 = typeof(LightSwitchApplication.OrderHeader).Equals(definitionType);
-            if (temp0) return typeof(OrderHeader);
-            temp0 = typeof(LightSwitchApplication.PaymentDetail).Equals(definitionType);
-            if (temp0) return typeof(PaymentDetail);
-            temp0 = typeof(LightSwitchApplication.InvoiceHeader).Equals(definitionType);
-            if (temp0) return typeof(InvoiceHeader);
-            temp0 = typeof(LightSwitchApplication.InvoiceDetail).Equals(definitionType);
-            if (temp0) return typeof(InvoiceDetail);
+            if (typeof(LightSwitchApplication.Source).Equals(definitionType)) return typeof(Source);
+            if (typeof(LightSwitchApplication.Destination).Equals(definitionType)) return typeof(Destination);
+            if (typeof(LightSwitchApplication.CityList).Equals(definitionType)) return typeof(CityList);
+            if (typeof(LightSwitchApplication.StateList).Equals(definitionType)) return typeof(StateList);
+            if (typeof(LightSwitchApplication.TruckOwner).Equals(definitionType)) return typeof(TruckOwner);
+            if (typeof(LightSwitchApplication.Carrier).Equals(definitionType)) return typeof(Carrier);
+            if (typeof(LightSwitchApplication.Driver).Equals(definitionType)) return typeof(Driver);
+            if (typeof(LightSwitchApplication.Product).Equals(definitionType)) return typeof(Product);
+            if (typeof(LightSwitchApplication.OrderHeader).Equals(definitionType)) return typeof(OrderHeader);
+            if (typeof(LightSwitchApplication.PaymentDetail).Equals(definitionType)) return typeof(PaymentDetail);
+            if (typeof(LightSwitchApplication.InvoiceHeader).Equals(definitionType)) return typeof(InvoiceHeader);
+            if (typeof(LightSwitchApplication.InvoiceDetail).Equals(definitionType)) return typeof(InvoiceDetail);
             return null;
         }
     }
