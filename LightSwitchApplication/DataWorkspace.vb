@@ -42,9 +42,9 @@ Public NotInheritable Class DataWorkspace
         Shared Sub New()
             ' Reading this shared field makes PropertySetProperties initialize, so the
             ' ApplicationData entry exists as soon as DetailsClass is first touched rather
-            ' than on first property access. The local c is never used. The read is the whole
-            ' point of this line.
-            Dim c As Global.Microsoft.LightSwitch.Details.Framework.DataWorkspaceDataServiceProperty(Of DataWorkspace, DataWorkspace.DetailsClass, Global.LightSwitchApplication.ApplicationData).Entry = DataWorkspace.DetailsClass.PropertySetProperties.ApplicationData
+            ' than on first property access. The local initializeEntry is never used. The
+            ' read is the whole point of this line.
+            Dim initializeEntry As Global.Microsoft.LightSwitch.Details.Framework.DataWorkspaceDataServiceProperty(Of DataWorkspace, DataWorkspace.DetailsClass, Global.LightSwitchApplication.ApplicationData).Entry = DataWorkspace.DetailsClass.PropertySetProperties.ApplicationData
         End Sub
 
         Public Sub New()

@@ -56,7 +56,7 @@ Public NotInheritable Class StateList
             ' Reading a shared field of PropertySetProperties makes that class set up all of
             ' its shared entries here. This ties the property entries' creation to this type's
             ' setup, so removing this read changes when they are built.
-            Dim __property1 As EntityStorageProperty(Of StateList, StateList.DetailsClass, Integer).Entry = StateList.DetailsClass.PropertySetProperties.Id
+            Dim initializeEntry As EntityStorageProperty(Of StateList, StateList.DetailsClass, Integer).Entry = StateList.DetailsClass.PropertySetProperties.Id
         End Sub
         
         Private Shared Function __StateList_CreateNew(ByVal es As EntitySet(Of StateList)) As StateList
