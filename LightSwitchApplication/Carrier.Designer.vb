@@ -159,8 +159,7 @@ Partial Public NotInheritable Class Carrier
         End Sub
 
         Private Shared Function __Carrier_AllowSaveWithErrors(ByVal e As Carrier) As Boolean
-            Dim retVal As Boolean = False
-            Return retVal
+            Return False
         End Function
 #End Region
 

@@ -93,8 +93,7 @@ Public NotInheritable Class Driver
         End Sub
 
         Private Shared Function __Driver_AllowSaveWithErrors(ByVal e As Driver) As Boolean
-            Dim retVal As Boolean = False
-            Return retVal
+            Return False
         End Function
 #End Region
 

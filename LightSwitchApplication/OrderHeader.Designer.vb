@@ -549,8 +549,7 @@ Partial Public NotInheritable Class OrderHeader
         End Sub
 
         Private Shared Function __OrderHeader_AllowSaveWithErrors(ByVal e As OrderHeader) As Boolean
-            Dim retVal As Boolean = False
-            Return retVal
+            Return False
         End Function
 #End Region
 

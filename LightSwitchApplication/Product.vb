@@ -134,8 +134,7 @@ Public NotInheritable Class Product
         End Sub
 
         Private Shared Function __Product_AllowSaveWithErrors(ByVal e As Product) As Boolean
-            Dim retVal As Boolean = False
-            Return retVal
+            Return False
         End Function
 #End Region
 

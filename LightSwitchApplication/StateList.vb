@@ -67,8 +67,7 @@ Public NotInheritable Class StateList
         Private Shared Function __StateList_AllowSaveWithErrors(ByVal e As StateList) As Boolean
             ' This always returns false, so the Entry never gets a true answer for saving a
             ' StateList that has validation errors.
-            Dim canSave As Boolean = false
-            Return canSave
+            Return False
         End Function
         
         Public Sub New()
