@@ -375,9 +375,9 @@ Public NotInheritable Class StateList
         Get
             ' Each step relies on the one before it: the entity's details give its entity set,
             ' the set's details give its data service, and that service's details give the
-            ' workspace. The outer CType is needed because the framework hands back a general
+            ' workspace. The CType is needed because the framework hands back a general
             ' workspace type, not this application's DataWorkspace.
-            Return CType(CType(CType(Me.Details,Microsoft.LightSwitch.Details.Framework.Base.EntityDetails(Of LightSwitchApplication.StateList, LightSwitchApplication.StateList.DetailsClass)).EntitySet,Microsoft.LightSwitch.Framework.EntitySet(Of LightSwitchApplication.StateList)).Details.DataService.Details.DataWorkspace,DataWorkspace)
+            Return CType(Me.Details.EntitySet.Details.DataService.Details.DataWorkspace,DataWorkspace)
         End Get
     End Property
     
