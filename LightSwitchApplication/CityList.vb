@@ -187,7 +187,7 @@ Public NotInheritable Class CityList
             ' Reading one shared field forces the shared fields of PropertySetProperties to
             ' initialize, so every property entry exists once DetailsClass is first used. The
             ' local variable itself is never read.
-            Dim p_86223f34de314a60bc23700624432121 As EntityStorageProperty(Of CityList, DetailsClass, Integer).Entry = PropertySetProperties.Id
+            Dim initializeEntry As EntityStorageProperty(Of CityList, DetailsClass, Integer).Entry = PropertySetProperties.Id
         End Sub
 
         ''' <summary>

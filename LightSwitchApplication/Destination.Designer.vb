@@ -239,7 +239,7 @@ Partial Public NotInheritable Class Destination
         End Sub
 
         Shared Sub New()
-            Dim c As Microsoft.LightSwitch.Details.Framework.EntityStorageProperty(Of Destination, Destination.DetailsClass, System.Int32).Entry = Destination.DetailsClass.PropertySetProperties.Id
+            Dim initializeEntry As Microsoft.LightSwitch.Details.Framework.EntityStorageProperty(Of Destination, Destination.DetailsClass, System.Int32).Entry = Destination.DetailsClass.PropertySetProperties.Id
         End Sub
 
 #Region "Entry"
@@ -761,7 +761,7 @@ Partial Public NotInheritable Class Destination
             End Sub
 
             Private Shared Function _CityLists_GetImplementationValue(ByVal d As Destination.DetailsClass) As LightSwitchApplication.CityList
-                Return d.GetImplementationValue(Of LightSwitchApplication.CityList, LightSwitchApplication.CityList.DetailsClass)(Destination.DetailsClass.PropertySetProperties.CityLists, d._CityLists, Function(k As Destination.DetailsClass.IImplementation) k.CityLists)
+                Return d.GetImplementationValue(Of LightSwitchApplication.CityList, LightSwitchApplication.CityList.DetailsClass)(Destination.DetailsClass.PropertySetProperties.CityLists, d._CityLists, Function(i As Destination.DetailsClass.IImplementation) i.CityLists)
             End Function
 
             Private Shared Sub _CityLists_SetImplementationValue(ByVal d As Destination.DetailsClass, ByVal v As LightSwitchApplication.CityList)
@@ -791,7 +791,7 @@ Partial Public NotInheritable Class Destination
             End Sub
 
             Private Shared Function _StateList_GetImplementationValue(ByVal d As Destination.DetailsClass) As LightSwitchApplication.StateList
-                Return d.GetImplementationValue(Of LightSwitchApplication.StateList, LightSwitchApplication.StateList.DetailsClass)(Destination.DetailsClass.PropertySetProperties.StateList, d._StateList, Function(k As Destination.DetailsClass.IImplementation) k.StateList)
+                Return d.GetImplementationValue(Of LightSwitchApplication.StateList, LightSwitchApplication.StateList.DetailsClass)(Destination.DetailsClass.PropertySetProperties.StateList, d._StateList, Function(i As Destination.DetailsClass.IImplementation) i.StateList)
             End Function
 
             Private Shared Sub _StateList_SetImplementationValue(ByVal d As Destination.DetailsClass, ByVal v As LightSwitchApplication.StateList)
