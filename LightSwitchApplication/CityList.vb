@@ -206,8 +206,7 @@ Public NotInheritable Class CityList
 
         Private Shared Function __CityList_AllowSaveWithErrors(ByVal e As CityList) As Boolean
             ' Always False, and nothing in this class sets it otherwise.
-            Dim result_d31532a30ab5474696cf56e6c934f3f0 As Boolean = False
-            Return result_d31532a30ab5474696cf56e6c934f3f0
+            Return False
         End Function
 
         Public Sub New()

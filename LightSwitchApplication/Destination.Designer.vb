@@ -255,8 +255,7 @@ Partial Public NotInheritable Class Destination
         Private Shared Sub __Destination_Created(ByVal e As Destination)
         End Sub
         Private Shared Function __Destination_AllowSaveWithErrors(ByVal e As Destination) As Boolean
-            Dim retVal As Boolean = False
-            Return retVal
+            Return False
         End Function
 #End Region
 

@@ -236,8 +236,7 @@ Public NotInheritable Class InvoiceDetail
         ''' validation errors.
         ''' </summary>
         Private Shared Function __InvoiceDetail_AllowSaveWithErrors(ByVal e As InvoiceDetail) As Boolean
-            Dim result As Boolean = False
-            Return result
+            Return False
         End Function
 
         Public Sub New()

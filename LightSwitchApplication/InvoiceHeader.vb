@@ -389,8 +389,7 @@ Public NotInheritable Class InvoiceHeader
         ''' __InvoiceHeaderEntry as the allow-save-with-errors callback.
         ''' </summary>
         Private Shared Function __InvoiceHeader_AllowSaveWithErrors(ByVal e As InvoiceHeader) As Boolean
-            Dim allowSaveWithErrors As Boolean = False
-            Return allowSaveWithErrors
+            Return False
         End Function
 
         ''' <summary>

@@ -316,8 +316,7 @@ Public NotInheritable Class Source
         ''' Always False, so a Source that has validation errors cannot be saved.
         ''' </summary>
         Private Shared Function __Source_AllowSaveWithErrors(ByVal e As Source) As Boolean
-            Dim result As Boolean = False
-            Return result
+            Return False
         End Function
 
         Public Sub New()

@@ -333,10 +333,10 @@ Public NotInheritable Class TruckOwner
         End Sub
 
         Private Shared Function __TruckOwner_AllowSaveWithErrors(ByVal e As TruckOwner) As Boolean
-            ' Nothing converted to Boolean is False, so this callback always answers False.
+            ' This callback always answers False.
             ' The entity entry never reports that a TruckOwner may be saved while it has
             ' validation errors.
-            Return Nothing
+            Return False
         End Function
 
 
