@@ -494,11 +494,11 @@ Public NotInheritable Class TruckOwner
             End Sub
 
             ''' <summary>
-            ''' There is no Return, so the function yields False and this callback never makes
-            ''' Id read-only. The same holds for every other _X_ComputeIsReadOnly function in
-            ''' this class.
+            ''' Returns False, so this callback never makes Id read-only. The same holds for
+            ''' every other _X_ComputeIsReadOnly function in this class.
             ''' </summary>
             Private Shared Function _Id_ComputeIsReadOnly(ByVal e As TruckOwner) As Boolean
+                Return False
             End Function
 
             ''' <summary>
@@ -532,6 +532,7 @@ Public NotInheritable Class TruckOwner
             End Sub
 
             Private Shared Function _LastName_ComputeIsReadOnly(ByVal e As TruckOwner) As Boolean
+                Return False
             End Function
 
             Private Shared Sub _LastName_Validate(ByVal e As TruckOwner, ByVal r As Microsoft.LightSwitch.EntityValidationResultsBuilder)
@@ -555,6 +556,7 @@ Public NotInheritable Class TruckOwner
             End Sub
 
             Private Shared Function _FirstName_ComputeIsReadOnly(ByVal e As TruckOwner) As Boolean
+                Return False
             End Function
 
             Private Shared Sub _FirstName_Validate(ByVal e As TruckOwner, ByVal r As Microsoft.LightSwitch.EntityValidationResultsBuilder)
@@ -578,6 +580,7 @@ Public NotInheritable Class TruckOwner
             End Sub
 
             Private Shared Function _Address1_ComputeIsReadOnly(ByVal e As TruckOwner) As Boolean
+                Return False
             End Function
 
             Private Shared Sub _Address1_Validate(ByVal e As TruckOwner, ByVal r As Microsoft.LightSwitch.EntityValidationResultsBuilder)
@@ -601,6 +604,7 @@ Public NotInheritable Class TruckOwner
             End Sub
 
             Private Shared Function _Address2_ComputeIsReadOnly(ByVal e As TruckOwner) As Boolean
+                Return False
             End Function
 
             Private Shared Sub _Address2_Validate(ByVal e As TruckOwner, ByVal r As Microsoft.LightSwitch.EntityValidationResultsBuilder)
@@ -624,6 +628,7 @@ Public NotInheritable Class TruckOwner
             End Sub
 
             Private Shared Function _Pin_ComputeIsReadOnly(ByVal e As TruckOwner) As Boolean
+                Return False
             End Function
 
             Private Shared Sub _Pin_Validate(ByVal e As TruckOwner, ByVal r As Microsoft.LightSwitch.EntityValidationResultsBuilder)
@@ -647,6 +652,7 @@ Public NotInheritable Class TruckOwner
             End Sub
 
             Private Shared Function _PrimaryPhone_ComputeIsReadOnly(ByVal e As TruckOwner) As Boolean
+                Return False
             End Function
 
             Private Shared Sub _PrimaryPhone_Validate(ByVal e As TruckOwner, ByVal r As Microsoft.LightSwitch.EntityValidationResultsBuilder)
@@ -670,6 +676,7 @@ Public NotInheritable Class TruckOwner
             End Sub
 
             Private Shared Function _SecondaryPhone_ComputeIsReadOnly(ByVal e As TruckOwner) As Boolean
+                Return False
             End Function
 
             Private Shared Sub _SecondaryPhone_Validate(ByVal e As TruckOwner, ByVal r As Microsoft.LightSwitch.EntityValidationResultsBuilder)
@@ -693,6 +700,7 @@ Public NotInheritable Class TruckOwner
             End Sub
 
             Private Shared Function _Email_ComputeIsReadOnly(ByVal e As TruckOwner) As Boolean
+                Return False
             End Function
 
             Private Shared Sub _Email_Validate(ByVal e As TruckOwner, ByVal r As Microsoft.LightSwitch.EntityValidationResultsBuilder)
@@ -746,6 +754,7 @@ Public NotInheritable Class TruckOwner
             End Sub
 
             Private Shared Function _CityList_ComputeIsReadOnly(ByVal e As TruckOwner) As Boolean
+                Return False
             End Function
 
             Private Shared Sub _CityList_Validate(ByVal e As TruckOwner, ByVal r As Microsoft.LightSwitch.EntityValidationResultsBuilder)
@@ -785,6 +794,7 @@ Public NotInheritable Class TruckOwner
             End Sub
 
             Private Shared Function _StateList_ComputeIsReadOnly(ByVal e As TruckOwner) As Boolean
+                Return False
             End Function
 
             Private Shared Sub _StateList_Validate(ByVal e As TruckOwner, ByVal r As Microsoft.LightSwitch.EntityValidationResultsBuilder)
