@@ -15,9 +15,8 @@ Public NotInheritable Class InvoiceDetail
     <System.CodeDom.Compiler.GeneratedCodeAttribute("Microsoft.LightSwitch.BuildTasks.CodeGen", "10.0.0.0")>  _
     <System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
     Public Sub New()
-        ' Nothing is cast to the EntitySet type so the call resolves to the other constructor. An
-        ' entity made this way starts without an owning set.
-        Me.New(CType(Nothing, Global.Microsoft.LightSwitch.Framework.EntitySet(Of InvoiceDetail)))
+        ' An entity made this way starts without an owning set.
+        Me.New(Nothing)
     End Sub
 
     <System.CodeDom.Compiler.GeneratedCodeAttribute("Microsoft.LightSwitch.BuildTasks.CodeGen", "10.0.0.0")>  _

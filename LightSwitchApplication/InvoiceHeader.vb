@@ -234,9 +234,9 @@ Public NotInheritable Class InvoiceHeader
             i = i + invoiceDetail.PaidAmount
         Next invoiceDetail
 
-        ' i is already a Decimal, so CDec leaves the value unchanged. Because result is ByRef,
-        ' this assignment is the only way the sum reaches _PaidAmount_ComputeValue.
-        result = CDec(i)
+        ' Because result is ByRef, this assignment is the only way the sum reaches
+        ' _PaidAmount_ComputeValue.
+        result = i
     End Sub
 
     Private Sub NetRemaining_Compute(ByRef result As Decimal)

@@ -19,7 +19,7 @@ Public NotInheritable Class PaymentDetail
 
         ' This overload passes a Nothing entity set, so the instance is created without belonging
         ' to any set.
-        Me.New(CType(Nothing, EntitySet(Of PaymentDetail)))
+        Me.New(Nothing)
 
     End Sub
 
@@ -40,9 +40,8 @@ Public NotInheritable Class PaymentDetail
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.CodeDom.Compiler.GeneratedCodeAttribute("Microsoft.LightSwitch.BuildTasks.CodeGen", "10.0.0.0")> _
     Private ReadOnly Property Application() As Microsoft.LightSwitch.IApplication(Of DataWorkspace)
         Get
-            ' Application.Current is cast to the typed interface so callers get this application's
-            ' DataWorkspace type.
-            Return CType(LightSwitchApplication.Application.Current, Microsoft.LightSwitch.IApplication(Of DataWorkspace))
+            ' Application.Current is already typed with this application's DataWorkspace.
+            Return LightSwitchApplication.Application.Current
         End Get
     End Property
 

@@ -18,9 +18,8 @@ Public NotInheritable Class Source
     <DebuggerNonUserCode()> _
     <GeneratedCode("Microsoft.LightSwitch.BuildTasks.CodeGen", "10.0.0.0")> _
     Public Sub New()
-        ' The cast to EntitySet(Of Source) names which constructor to call. An entity built
-        ' this way starts with no entity set.
-        Me.New(CType(Nothing, EntitySet(Of Source)))
+        ' An entity built this way starts with no entity set.
+        Me.New(Nothing)
     End Sub
 
     <DebuggerNonUserCode()> _
@@ -783,10 +782,9 @@ Public NotInheritable Class Source
             End Function
 
             Private Shared Sub _CityList_SetImplementationValue(ByVal d As Source.DetailsClass, ByVal v As Global.LightSwitchApplication.CityList)
-                ' The value is widened to EntityObject so the helper can reach its
-                ' implementation. The lambda then stores that implementation, typed as
-                ' IEntityImplementation, on the underlying entity.
-                d.SetImplementationValue(Of Global.LightSwitchApplication.CityList, Global.LightSwitchApplication.CityList.DetailsClass)(CityList, d._CityList, Sub(i As Source.DetailsClass.IImplementation, ev As IEntityImplementation) i.CityList = ev, CType(v, EntityObject(Of Global.LightSwitchApplication.CityList, Global.LightSwitchApplication.CityList.DetailsClass)))
+                ' The helper takes the implementation behind v. The lambda then stores that
+                ' implementation, typed as IEntityImplementation, on the underlying entity.
+                d.SetImplementationValue(Of Global.LightSwitchApplication.CityList, Global.LightSwitchApplication.CityList.DetailsClass)(CityList, d._CityList, Sub(i As Source.DetailsClass.IImplementation, ev As IEntityImplementation) i.CityList = ev, v)
             End Sub
 
             Private Shared Sub _CityList_Refresh(ByVal d As Source.DetailsClass)
@@ -827,7 +825,7 @@ Public NotInheritable Class Source
             End Function
 
             Private Shared Sub _StateList_SetImplementationValue(ByVal d As Source.DetailsClass, ByVal v As Global.LightSwitchApplication.StateList)
-                d.SetImplementationValue(Of Global.LightSwitchApplication.StateList, Global.LightSwitchApplication.StateList.DetailsClass)(StateList, d._StateList, Sub(i As Source.DetailsClass.IImplementation, ev As IEntityImplementation) i.StateList = ev, CType(v, EntityObject(Of Global.LightSwitchApplication.StateList, Global.LightSwitchApplication.StateList.DetailsClass)))
+                d.SetImplementationValue(Of Global.LightSwitchApplication.StateList, Global.LightSwitchApplication.StateList.DetailsClass)(StateList, d._StateList, Sub(i As Source.DetailsClass.IImplementation, ev As IEntityImplementation) i.StateList = ev, v)
             End Sub
 
             Private Shared Sub _StateList_Refresh(ByVal d As Source.DetailsClass)
@@ -850,10 +848,9 @@ Public NotInheritable Class Source
             End Sub
 
             Private Shared Function _OrderHeaders_GetReferencedEntities(ByVal d As Source.DetailsClass) As IEnumerable(Of OrderHeader)
-                ' The cast to the base EntityDetails reaches its GetReferencedEntities. That
-                ' member yields the OrderHeader entities linked to this Source through
-                ' _OrderHeaders.
-                Return CType(d, EntityDetails(Of Source, Source.DetailsClass)).GetReferencedEntities(Of OrderHeader, OrderHeader.DetailsClass)(OrderHeaders, d._OrderHeaders)
+                ' GetReferencedEntities yields the OrderHeader entities linked to this Source
+                ' through _OrderHeaders.
+                Return d.GetReferencedEntities(Of OrderHeader, OrderHeader.DetailsClass)(OrderHeaders, d._OrderHeaders)
             End Function
 
             Private Shared Function _OrderHeaders_GetEntityCollection(ByVal d As Source.DetailsClass) As System.Collections.IEnumerable
