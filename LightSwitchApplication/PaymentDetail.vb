@@ -165,7 +165,7 @@ Public NotInheritable Class PaymentDetail
             ' The local is not read again. Reading PropertySetProperties.Id makes that class run
             ' its shared field initializers, so every property entry exists once DetailsClass is
             ' initialized.
-            Dim entry As Microsoft.LightSwitch.Details.Framework.EntityStorageProperty(Of PaymentDetail, PaymentDetail.DetailsClass, System.Int32).Entry = PaymentDetail.DetailsClass.PropertySetProperties.Id
+            Dim initializeEntry As Microsoft.LightSwitch.Details.Framework.EntityStorageProperty(Of PaymentDetail, PaymentDetail.DetailsClass, System.Int32).Entry = PaymentDetail.DetailsClass.PropertySetProperties.Id
 
         End Sub
 

@@ -294,7 +294,7 @@ Public NotInheritable Class Source
             ' Reading one shared field of PropertySetProperties makes its shared fields
             ' initialize now. That way every property Entry exists before the first Source is
             ' built. The local itself is never used.
-            Dim id As EntityStorageProperty(Of Source, Source.DetailsClass, Int32).Entry = PropertySetProperties.Id
+            Dim initializeEntry As EntityStorageProperty(Of Source, Source.DetailsClass, Int32).Entry = PropertySetProperties.Id
         End Sub
 
         ''' <summary>
